@@ -1,0 +1,57 @@
+Partial Class PanelTicketClass
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents PanelSectionSelect As System.Windows.Forms.Panel
+    Friend WithEvents LabelTitleBar As System.Windows.Forms.Label
+    Friend WithEvents PanelLayout1 As System.Windows.Forms.Panel
+    Friend WithEvents ButtonSectionSelected As System.Windows.Forms.Button
+    Friend WithEvents PanelTicketIssue As System.Windows.Forms.Panel
+    Friend WithEvents LabelTicketIssueTitleBar As System.Windows.Forms.Label
+    Friend WithEvents PanelLayout7 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLayout6 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLayout5 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLayout4 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLayout3 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLayout2 As System.Windows.Forms.Panel
+    Friend WithEvents LabelClock As System.Windows.Forms.Label
+    Friend WithEvents Timer As System.Windows.Forms.Timer
+    Friend WithEvents LabelParkSections As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxParkSections As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelParkSpaceVehiclePlate As System.Windows.Forms.Label
+    Friend WithEvents ButtonPlateOCR As System.Windows.Forms.Button
+    Friend WithEvents ButtonDisability As System.Windows.Forms.Button
+    Friend WithEvents ButtonNewTicket As System.Windows.Forms.Button
+    Friend WithEvents TreeViewParkRoadSections As System.Windows.Forms.TreeView
+    Friend WithEvents TabControlTicket As System.Windows.Forms.TabControl
+    Friend WithEvents TabPageSectionSelect As System.Windows.Forms.TabPage
+    Friend WithEvents TabPageTicketIssue As System.Windows.Forms.TabPage
+    Friend WithEvents ButtonSectionReselect As System.Windows.Forms.Button
+    Friend WithEvents ButtonResetRoadSelect As System.Windows.Forms.Button
+    Friend WithEvents PanelTouchkey As System.Windows.Forms.Panel
+    Friend WithEvents ButtonReprint As System.Windows.Forms.Button
+    Friend WithEvents TabPageReplaceTicket As System.Windows.Forms.TabPage
+    Friend WithEvents PanelLayout8 As System.Windows.Forms.Panel
+    Friend WithEvents LabelReplaceTicket As System.Windows.Forms.Label
+    Friend WithEvents TextBoxReplaceTicket1 As System.Windows.Forms.TextBox
+    Friend WithEvents LabelReplaceTicket1 As System.Windows.Forms.Label
+    Friend WithEvents PanelLayout11 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLayout10 As System.Windows.Forms.Panel
+    Friend WithEvents PanelLayout9 As System.Windows.Forms.Panel
+    Friend WithEvents TextBoxReplaceTicket3 As System.Windows.Forms.TextBox
+    Friend WithEvents LabelReplaceTicket3 As System.Windows.Forms.Label
+    Friend WithEvents TextBoxReplaceTicket2 As System.Windows.Forms.TextBox
+    Friend WithEvents LabelReplaceTicket2 As System.Windows.Forms.Label
+    Friend WithEvents PanelLayout12 As System.Windows.Forms.Panel
+    Friend WithEvents ButtonReplaceTicket As System.Windows.Forms.Button
+    Friend WithEvents LabelReplaceTicketInstruction As System.Windows.Forms.Label
+    Friend WithEvents ButtonClear1 As System.Windows.Forms.Button
+    Friend WithEvents ButtonClear3 As System.Windows.Forms.Button
+    Friend WithEvents ButtonClear2 As System.Windows.Forms.Button
+    Friend WithEvents ButtonParkSpaceNext As System.Windows.Forms.Button
+    Friend WithEvents ButtonParkSpacePrevious As System.Windows.Forms.Button
+    Friend WithEvents TextBoxCarPlate As System.Windows.Forms.TextBox
+    Friend WithEvents PanelLayout13 As System.Windows.Forms.Panel
+    Friend WithEvents LabelSpaceStatus As System.Windows.Forms.Label
+    Friend WithEvents TextBoxParkSpace As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonAdditionalButtons As System.Windows.Forms.Button
+End Class
