@@ -113,7 +113,7 @@ Public Class Device
 
     Public Shared Function GetAppPath() As String
         ' Drops the file name from the running assembly's location, leaving its folder.
-        Dim app As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase.ToString)
+        Dim app As String = System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
         GetAppPath = app
     End Function
 
@@ -183,3 +183,13 @@ Public Class Device
     End Sub
 
 End Class
+
+''' <summary>The Windows virtual key codes of the hardware keys.</summary>
+Public Enum VirtualKeyStates
+    VK_TAB = &H9
+    VK_RETURN = &HD
+    VK_LEFT = &H25
+    VK_UP = &H26
+    VK_RIGHT = &H27
+    VK_DOWN = &H28
+End Enum

@@ -354,7 +354,7 @@ Partial Public Class GT_DataSet
             Me.Item(Me.tableGT_Ticket.WebserviceUploadedColumn) = Global.System.Convert.DBNull
         End Sub
         
-        Default Public Property StartTime(ByVal TicketSlot As Integer) As Integer
+        Default Public Overloads Property StartTime(ByVal TicketSlot As Integer) As Integer
             Get
                 If TicketSlot <= 0 Or TicketSlot > 21 Then
                     Return -2
@@ -368,6 +368,16 @@ Partial Public Class GT_DataSet
                 If TicketSlot > 0 And TicketSlot <= 21 Then
                     Me.Item("S" & CStr(TicketSlot) & "_StartTime") = value
                 End If
+            End Set
+        End Property
+        
+        ''' <summary>The column accessors reach DataRow.Item through this overload of the default property.</summary>
+        Default Public Overloads Property StartTime(ByVal column As Global.System.Data.DataColumn) As Object
+            Get
+                Return MyBase.Item(column)
+            End Get
+            Set(ByVal value As Object)
+                MyBase.Item(column) = value
             End Set
         End Property
         
@@ -870,5 +880,67 @@ Partial Public Class GT_DataSet
             End Get
         End Property
     End Class
+    
+    '''<summary>
+    '''Row event argument class
+    '''</summary>
+    Public Class GT_TicketRowChangeEvent
+        Inherits Global.System.EventArgs
+        
+        Private eventRow As GT_TicketRow
+        
+        Private eventAction As Global.System.Data.DataRowAction
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New(ByVal row As GT_TicketRow, ByVal action As Global.System.Data.DataRowAction)
+            MyBase.New
+            Me.eventRow = row
+            Me.eventAction = action
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property Row() As GT_TicketRow
+            Get
+                Return Me.eventRow
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property Action() As Global.System.Data.DataRowAction
+            Get
+                Return Me.eventAction
+            End Get
+        End Property
+    End Class
+    
+    Public Delegate Sub GT_VehicleTypeRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_VehicleTypeRowChangeEvent)
+    
+    Public Delegate Sub GT_DisabilityRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_DisabilityRowChangeEvent)
+    
+    Public Delegate Sub GT_HolidayRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_HolidayRowChangeEvent)
+    
+    Public Delegate Sub GT_MonthlyRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_MonthlyRowChangeEvent)
+    
+    Public Delegate Sub GT_ParkingSpaceRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_ParkingSpaceRowChangeEvent)
+    
+    Public Delegate Sub GT_RateRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_RateRowChangeEvent)
+    
+    Public Delegate Sub GT_RateTypeRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_RateTypeRowChangeEvent)
+    
+    Public Delegate Sub GT_RegionRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_RegionRowChangeEvent)
+    
+    Public Delegate Sub GT_SectionRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_SectionRowChangeEvent)
+    
+    Public Delegate Sub GT_VehicleColorRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_VehicleColorRowChangeEvent)
+    
+    Public Delegate Sub GT_VehicleMakeRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_VehicleMakeRowChangeEvent)
+    
+    Public Delegate Sub GetHolidayTypesRowChangeEventHandler(ByVal sender As Object, ByVal e As GetHolidayTypesRowChangeEvent)
+    
+    Public Delegate Sub GT_EmployeeRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_EmployeeRowChangeEvent)
+    
+    Public Delegate Sub GT_SystemRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_SystemRowChangeEvent)
+    
+    Public Delegate Sub GT_TicketRowChangeEventHandler(ByVal sender As Object, ByVal e As GT_TicketRowChangeEvent)
     
 End Class

@@ -48,7 +48,7 @@ Public Class LHP30B_Printer
         ' Closing and zeroing the handle makes the next ResetSocket open a connection to the new
         ' MAC.
         If BlueToothSocket <> System.IntPtr.Zero Then
-            OpenNETCF.Net.Bluetooth.Device.uniCloseSocket(BlueToothSocket)
+            Device.uniCloseSocket(BlueToothSocket)
             BlueToothSocket = System.IntPtr.Zero
         End If
     End Sub
@@ -67,7 +67,7 @@ Public Class LHP30B_Printer
             Dim Data() As Byte = {}
             Data = System.Text.Encoding.Default.GetBytes(String.Join(vbCrLf, Result) & vbCrLf)
 
-            OpenNETCF.Net.Bluetooth.Device.uniTcpSend(BlueToothSocket, Data, CUInt(Data.Length))
+            Device.uniTcpSend(BlueToothSocket, Data, CUInt(Data.Length))
         Catch ex As Exception
             Return False
         End Try
@@ -78,16 +78,16 @@ Public Class LHP30B_Printer
         If PrinterMacAddress = "" Then
         Else
             If BlueToothSocket = System.IntPtr.Zero Then
-                BlueToothSocket = OpenNETCF.Net.Bluetooth.Device.uniOpenBluetoothSocket(PrinterMacAddress, PrinterPassword)
+                BlueToothSocket = Device.uniOpenBluetoothSocket(PrinterMacAddress, PrinterPassword)
             ElseIf BlueToothSocketLastReset + 60000 < Environment.TickCount Then
-                OpenNETCF.Net.Bluetooth.Device.uniCloseSocket(BlueToothSocket)
-                BlueToothSocket = OpenNETCF.Net.Bluetooth.Device.uniOpenBluetoothSocket(PrinterMacAddress, PrinterPassword)
+                Device.uniCloseSocket(BlueToothSocket)
+                BlueToothSocket = Device.uniOpenBluetoothSocket(PrinterMacAddress, PrinterPassword)
             End If
             BlueToothSocketLastReset = Environment.TickCount
         End If
 
     End Sub
     Public Function GetAppPath() As String
-        Return Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase.ToString)
+        Return Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
     End Function
 End Class

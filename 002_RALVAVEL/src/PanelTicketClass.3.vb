@@ -10,6 +10,10 @@ Partial Public Class PanelTicketClass
     Public WithEvents ComboBoxCarMake As System.Windows.Forms.ComboBox
     Private WithEvents BarcodeScanner As Scanner
 
+    Private Sub EnableScanner(ByVal Enable As Boolean)
+        BarcodeScanner.EnableScanner(Enable)
+    End Sub
+
     Private Sub ButtonSectionSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSectionSelected.Click
         Dim TempDic As Dictionary(Of String, String) = New Dictionary(Of String, String)
         Dim TempStrAry1, TempStrAry2 As String()

@@ -578,7 +578,7 @@ Partial Public Class PanelTicketClass
             ' Renewal is refused only when the existing ticket is dated today and the value at the
             ' nextslot column is still later than the current minute of the day. A ticket from an
             ' earlier date never blocks here.
-            If mytickets.ParkingDate.Date = Now.Date And mytickets.Item(nextslot) > Math.Floor(Now.TimeOfDay.TotalMinutes) Then
+            If mytickets.ParkingDate.Date = Now.Date And mytickets(nextslot) > Math.Floor(Now.TimeOfDay.TotalMinutes) Then
                 MsgBox("此車牌號碼已有開單紀錄，並尚未到可續單之時間!下一段開始時間" + GT_DataAccessClass.Time(mytickets.Item("S" + nextslot.ToString + "_StartTime")))
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)

@@ -392,8 +392,8 @@ Partial Public Class PanelTicketClass
             ' The ticket value at fromSlot is the start minute of the next period. A value later
             ' than the current minute means continuation is not yet allowed, and the message shows
             ' that time.
-            If FoundTicket.Item(fromSlot) > Floor(Now.TimeOfDay.TotalMinutes) Then
-                MsgBox("此車牌號碼已有開單紀錄，並尚未到可續單之時間!下一段開始時間" & GT_DataAccessClass.Time(FoundTicket.Item(fromSlot)))
+            If FoundTicket(fromSlot) > Floor(Now.TimeOfDay.TotalMinutes) Then
+                MsgBox("此車牌號碼已有開單紀錄，並尚未到可續單之時間!下一段開始時間" & GT_DataAccessClass.Time(FoundTicket(fromSlot)))
                 ButtonDisability.Enabled = True
                 BarcodeScanner.EnableScanner(True)
                 Return

@@ -1,3 +1,4 @@
+Imports RALVAVEL.GT_DataAccessClass
 Partial Public Class PanelTicketClass
     Inherits System.Windows.Forms.UserControl
 
@@ -23,11 +24,11 @@ Partial Public Class PanelTicketClass
         Dim img_path As String = pic_dir & img_file_name
 
         Dim txt As String = Ticket.CarPlateNo & " " & Ticket.Barcode2 & "_00 " & (Ticket.ParkingDate.Year - 1911).ToString & _
-                            Ticket.ParkingDate.ToString("/MM/dd") & " " & GT_DataAccessClass.Time(Ticket.Time(1))
+                            Ticket.ParkingDate.ToString("/MM/dd") & " " & GT_DataAccessClass.Time(Ticket.StartTime(1))
         Dim txt_label As String = "單號:" & Ticket.Barcode2 & System.Environment.NewLine
         Dim txt_info As String = "車格:" & GT.GetRegionName(Ticket.RegionID) & GT.GetSectionName(Ticket.SectionID) & Ticket.ParkingSpaceNo & System.Environment.NewLine & _
                                  "車牌:" & Ticket.CarPlateNo & System.Environment.NewLine & _
-                                 "時段:" & GT_DataAccessClass.Time(Ticket.Time(1)) & "(第" & 1 & "段)" & System.Environment.NewLine & _
+                                 "時段:" & GT_DataAccessClass.Time(Ticket.StartTime(1)) & "(第" & 1 & "段)" & System.Environment.NewLine & _
                                  "現在時間:" & GT_DataAccessClass.Time(CInt(Math.Floor(Now.TimeOfDay.TotalMinutes))) & System.Environment.NewLine
 
         Dim result As MsgBoxResult
@@ -140,8 +141,8 @@ Partial Public Class PanelTicketClass
             BarcodeScanner.EnableScanner(True)
             Exit Sub
         End If
-        If Ticket.Time(Slot) > Math.Floor(Now.TimeOfDay.TotalMinutes) Then
-            MsgBox("此單尚未到可續單之時間，下一段開始時間" & GT_DataAccessClass.Time(Ticket.Time(Slot)))
+        If Ticket.StartTime(Slot) > Math.Floor(Now.TimeOfDay.TotalMinutes) Then
+            MsgBox("此單尚未到可續單之時間，下一段開始時間" & GT_DataAccessClass.Time(Ticket.StartTime(Slot)))
             BarcodeScanner.EnableScanner(True)
             Exit Sub
         End If
@@ -159,7 +160,7 @@ Partial Public Class PanelTicketClass
                 Exit Sub
             End If
             ' -1 marks a slot with no time band, so the full ticket cannot be extended.
-            If Ticket.Time(GT.MaxTicketSlot + 1) = -1 Then      ' no more empty slot in this ticket
+            If Ticket.StartTime(GT.MaxTicketSlot + 1) = -1 Then      ' no more empty slot in this ticket
                 MsgBox("此單已無可續單之時段!!")
                 BarcodeScanner.EnableScanner(True)
                 Exit Sub
@@ -242,7 +243,7 @@ Partial Public Class PanelTicketClass
         ' 600, 630 and 660 minutes scanned at 665 are stamped one after another. The scanner stays
         ' disabled through the repeats, and each call resets the shared flags first. The
         ' follow-up-ticket branch never sets ConStamp, so it never repeats.
-        If ConStamp = True And (Ticket.Time(Slot + 1) <> -1) And Ticket.Time(Slot + 1) <= Math.Floor(Now.TimeOfDay.TotalMinutes) Then
+        If ConStamp = True And (Ticket.StartTime(Slot + 1) <> -1) And Ticket.StartTime(Slot + 1) <= Math.Floor(Now.TimeOfDay.TotalMinutes) Then
             'Repeat when stamping multiple ticket at same time with same barcode2
             TicketStampProcess(Ticket.Barcode2)
         Else
@@ -274,7 +275,7 @@ Partial Public Class PanelTicketClass
         Dim img_path As String = pic_dir & img_file_name
 
         Dim txt As String = ticket.CarPlateNo & " " & ticket.Barcode2 & "_" & (ticket_slot - 1).ToString.PadLeft(2, "0") & " " & (ticket.ParkingDate.Year - 1911).ToString & _
-                            ticket.ParkingDate.ToString("/MM/dd") & " " & GT_DataAccessClass.Time(ticket.Time(ticket_slot))
+                            ticket.ParkingDate.ToString("/MM/dd") & " " & GT_DataAccessClass.Time(ticket.StartTime(ticket_slot))
 
         Dim txtPlate As String = ticket.CarPlateNo
         Dim txtMust As String = StampTime
@@ -316,7 +317,7 @@ Partial Public Class PanelTicketClass
 
             PromptMessage = "單號:" & ticket.Barcode2 & System.Environment.NewLine & _
                             "車牌:" & ticket.CarPlateNo & System.Environment.NewLine & _
-                            "時段:" & GT_DataAccessClass.Time(ticket.Time(ticket_slot)) & "(第" & ticket_slot & "段)" & System.Environment.NewLine & _
+                            "時段:" & GT_DataAccessClass.Time(ticket.StartTime(ticket_slot)) & "(第" & ticket_slot & "段)" & System.Environment.NewLine & _
                             "現在時間:" & GT_DataAccessClass.Time(CInt(Math.Floor(Now.TimeOfDay.TotalMinutes))) & System.Environment.NewLine & _
                             "是否要完成續續此時段?(取消=取消續單)"
             ' No retakes the photo and Cancel reverts the stamp. Only Yes leaves the loop and
