@@ -1,0 +1,83 @@
+''' <summary>The program's start, its patches, version and exit (jobs 1, 2, 10, 11).</summary>
+Public Class StartTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        UI.Run(AddressOf CloseMain)
+    End Sub
+
+    <Fact>
+    Public Sub StartOpensTheDatabaseNamedInGT_DataDirAndShowsTheMenu()
+        UI.Run(Sub()
+                   Dim Db As String = NewDatabase()
+                   Using Answers As New Dialogs()
+                       Dim Main As GT_main = StartMain()
+                       Assert.True(Main.Enabled, Answers.ToString)
+                       Assert.Equal(IO.Path.GetDirectoryName(Db), Main.GT.DataPath)
+                       Assert.Equal("登入", Main.MainMenuItemLogin.Text)
+                       Assert.Empty(Answers.Texts)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EmptyGT_DataDirGivesItsMessageAndTheProgramExits()
+        UI.Run(Sub()
+                   NewDatabase()
+                   IO.File.WriteAllText(IO.Path.Combine(AppDir, "GT_DataDir.txt"), "")
+                   Using Answers As New Dialogs()
+                       Dim Main As GT_main = StartMain()
+                       Assert.StartsWith("GT_DataDir.txt讀取錯誤", Answers.Texts(0))
+                       Assert.Null(Main.GT)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SqlPatchInThePatchFolderRunsOnceAndIsDeleted()
+        UI.Run(Sub()
+                   Dim Db As String = NewDatabase()
+                   Dim Patch As String = IO.Path.Combine(IO.Path.GetDirectoryName(Db), "Patch", "1.txt")
+                   IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Patch))
+                   IO.File.WriteAllText(Patch, "UPDATE GT_System SET Value = 'P9' WHERE [Key] = 'MachineID';" & vbCrLf)
+                   Using Answers As New Dialogs()
+                       Dim Main As GT_main = StartMain()
+                       Assert.Contains("更新完畢，程式即將關閉！", Answers.Texts)
+                       Assert.False(IO.File.Exists(Patch))
+                       Assert.Equal("P9", New GT_DataAccessClass(Db).MachineID)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VersionShowsTheReleaseDate()
+        UI.Run(Sub()
+                   NewDatabase()
+                   Using Answers As New Dialogs()
+                       StartMain().MenuItem1.PerformClick()
+                       Assert.Equal({GT_main.GTApplicationReleaseDate}, Answers.Texts)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitSavesTheTicketsAndCloses()
+        UI.Run(Sub()
+                   Dim Db As String = NewDatabase()
+                   Using Answers As New Dialogs(MsgBoxResult.Yes)
+                       Dim Main As GT_main = StartMain()
+                       Dim Ticket As GT_DataSet.GT_TicketRow = Main.GT.GetAllTicket.NewGT_TicketRow()
+                       Ticket.Barcode1 = "B1"
+                       Ticket.Barcode2 = "T00120261215001"
+                       Ticket.ParkingDate = Now
+                       Main.GT.GetAllTicket.AddGT_TicketRow(Ticket)
+                       Main.MainMenuItemExit.PerformClick()
+                       Assert.Equal({"確定離開?"}, Answers.Texts)
+                       Assert.True(Main.IsDisposed)
+                       Dim Saved As New GT_DataAccessClass(Db)
+                       Saved.PostStartInit()
+                       Assert.Equal(1, Saved.GetAllTicket.Count)
+                   End Using
+               End Sub)
+    End Sub
+End Class

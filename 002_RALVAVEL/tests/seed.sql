@@ -1,0 +1,30 @@
+-- Test data: one machine with a printer, one employee, one region with one section of 20 spaces
+-- charged in 30-minute slots from 08:00 to 20:00, and the vehicle lists.
+INSERT INTO GT_System ([Key], Value) VALUES ('MachineID', 'T001');
+INSERT INTO GT_System ([Key], Value) VALUES ('PrinterMacAddress', '00137B535D19');
+INSERT INTO GT_System ([Key], Value) VALUES ('MaxTicketSlot', '10');
+INSERT INTO GT_Employee (EmpID, EmpName, EmpPassword, EmpActive, EmpOperator, EmpIP) VALUES ('1001', '王小明', '1234', 1, '', '');
+INSERT INTO GT_Employee (EmpID, EmpName, EmpPassword, EmpActive, EmpOperator, EmpIP) VALUES ('1002', '李大同', '5678', 0, '', '');
+INSERT INTO GT_Region (RegionID, RegionName, RegionBar2Code) VALUES ('A1', '中區', 'A1');
+INSERT INTO GT_Section (RegionID, SectionID, SectionName) VALUES ('A1', 'S01', '中正路');
+INSERT INTO GT_Section (RegionID, SectionID, SectionName) VALUES ('A1', 'S02', '中山路');
+INSERT INTO GT_ParkingSpace (RegionID, SectionID, BlockID, Prefix, SerialStart, SerialEnd, SerialLength) VALUES ('A1', 'S01', 'B1', '', 1, 20, 4);
+INSERT INTO GT_ParkingSpace (RegionID, SectionID, BlockID, Prefix, SerialStart, SerialEnd, SerialLength) VALUES ('A1', 'S02', 'B2', 'M', 1, 5, 3);
+INSERT INTO GT_Rate (BlockID, HolidayID, Disability, TicketSlotStart, TicketSlotEnd, TicketSlotTime, TicketSlotRate, StartTime, EndTime, DateStart, DateEnd, RateTypeID) VALUES ('B1', 0, 0, 1, 24, 30, 20, 480, 1200, '20000101', '29991231', 1);
+INSERT INTO GT_VehicleType (TypeID, TypeName) VALUES ('1', '小客車');
+INSERT INTO GT_VehicleType (TypeID, TypeName) VALUES ('2', '貨車');
+INSERT INTO GT_VehicleType (TypeID, TypeName) VALUES ('3', '機車');
+INSERT INTO GT_VehicleTypeMoto (TypeID, TypeName) VALUES ('3', '機車');
+INSERT INTO GT_VehicleMake (MakeID, MakeName) VALUES ('01', 'TOYOTA');
+INSERT INTO GT_VehicleMake (MakeID, MakeName) VALUES ('02', 'NISSAN');
+INSERT INTO GT_VehicleMake (MakeID, MakeName) VALUES ('03', 'HONDA');
+INSERT INTO GT_VehicleMake (MakeID, MakeName) VALUES ('04', 'FORD');
+INSERT INTO GT_VehicleMakeMoto (MakeID, MakeName) VALUES ('01', 'KYMCO');
+INSERT INTO GT_VehicleColor (ColorID, ColorName) VALUES ('01', '白');
+INSERT INTO GT_VehicleColor (ColorID, ColorName) VALUES ('02', '黑');
+INSERT INTO GT_VehicleColor (ColorID, ColorName) VALUES ('03', '銀');
+INSERT INTO GT_VehicleColor (ColorID, ColorName) VALUES ('04', '紅');
+INSERT INTO GT_VehicleColor (ColorID, ColorName) VALUES ('05', '藍');
+INSERT INTO GT_VehicleColor (ColorID, ColorName) VALUES ('06', '綠');
+INSERT INTO GT_VehicleColor (ColorID, ColorName) VALUES ('07', '灰');
+INSERT INTO GT_VehicleColorMoto (ColorID, ColorName) VALUES ('01', '白');

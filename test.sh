@@ -1,0 +1,40 @@
+#!/usr/bin/env bash
+# Builds everything and runs all tests under Mono (Xvfb when there is no display), with the
+# stand-in servers of stubs/servers.sh and a test run folder of their own. Ends with a line
+# "N passed, M failed".
+set -uo pipefail
+top="$(cd "$(dirname "$0")" && pwd)"
+"$top/build.sh" || exit 1
+
+export MONO_IOMAP=all
+export GT_TEST_RUN="$(mktemp -d /tmp/gt-test.XXXXXX)"
+export GT_PRINTER_DIR="$GT_TEST_RUN/Printer"
+export GT_SCAN_FILE="$GT_TEST_RUN/scan.txt"
+export LD_LIBRARY_PATH="$top/build${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
+mkdir -p "$GT_PRINTER_DIR" /SDMMC
+touch "$GT_SCAN_FILE"
+. "$top/stubs/servers.sh"
+if [ -z "${DISPLAY:-}" ]; then
+    export DISPLAY=:98
+    Xvfb :98 -screen 0 1024x768x24 >/dev/null 2>&1 &
+    xvfb=$!
+    trap 'kill $xvfb' EXIT
+    sleep 1
+fi
+
+runner="$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)"
+# Each test runs in a process of its own: the program's start, exit and updates call
+# Application.Exit, which ends the WinForms state of the process they run in.
+passed=0; failed=0
+for dll in "$top"/build/tests/*/*.Tests.dll; do
+    for test in $(csharp -e "foreach (var t in System.Reflection.Assembly.LoadFrom(\"$dll\").GetTypes()) foreach (var m in t.GetMethods()) foreach (var a in m.GetCustomAttributesData()) if (a.AttributeType.Name == \"FactAttribute\") System.Console.WriteLine(t.FullName + \".\" + m.Name);"); do
+        if (cd / && timeout 300 mono "$runner" "$dll" -noshadow -nologo -method "$test") > "$GT_TEST_RUN/out.txt" 2>&1 \
+            && grep -q "Total: 1, Errors: 0, Failed: 0, Skipped: 0" "$GT_TEST_RUN/out.txt"; then
+            passed=$((passed + 1)); echo "PASS $test"
+        else
+            failed=$((failed + 1)); echo "FAIL $test"; grep -v "^ *at " "$GT_TEST_RUN/out.txt" | sed 's/^/    /'
+        fi
+    done
+done
+echo "$passed passed, $failed failed"
+[ "$failed" -eq 0 ] && [ "$passed" -gt 0 ]
