@@ -73,7 +73,6 @@ Partial Class GT_main
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(480, 588)
-        Me.Enabled = False
         Me.Font = New System.Drawing.Font("Tahoma", 10.0!, System.Drawing.FontStyle.Regular)
         Me.Location = New System.Drawing.Point(0, 0)
         Me.Menu = Me.MainMenu

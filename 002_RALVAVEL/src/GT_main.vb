@@ -68,9 +68,10 @@ Public Class GT_main
     End Sub
     Private Sub GT_main_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
-        ' The designer starts the form disabled. Only the first paint queues PostStartInit on a
-        ' pool thread and enables the form. Menu handlers check GT.IsInitialized because that work
-        ' may still be running when the user clicks.
+        ' Only the first paint queues PostStartInit on a pool thread and enables the form. The form
+        ' is not disabled before it is first shown: under Mono a form shown disabled never takes
+        ' menu clicks again. Menu handlers check GT.IsInitialized because that work may still be
+        ' running when the user clicks.
         If first Then
             first = False
             'Starting DB Post Init Process
@@ -93,8 +94,8 @@ Public Class GT_main
             Application.Exit()
         End If
 
-        ' The form is disabled until the first paint and during the download flows. No upload is
-        ' queued then, so uploads never overlap with startup or with a data update.
+        ' The form is disabled during the download flows. No upload is queued then, so uploads
+        ' never overlap with a data update.
         If Me.Enabled Then
             ThreadPool.QueueUserWorkItem(Sub()
                                              GT.SendWebserviceProcess()
