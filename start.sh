@@ -26,7 +26,8 @@ import sqlite3, sys
 c = sqlite3.connect(sys.argv[1])
 c.executescript(open(sys.argv[2], encoding="utf-8").read())
 for k, v in {"WebServiceURL": "$GT_WS_URL", "WebServicePassword": "$GT_WS_PASSWORD",
-             "FtpServer": "$GT_FTP_SERVER", "FtpUser": "$GT_FTP_USER", "FtpPassword": "$GT_FTP_PASSWORD"}.items():
+             "FtpServer": "$GT_FTP_SERVER", "FtpUser": "$GT_FTP_USER", "FtpPassword": "$GT_FTP_PASSWORD",
+             "BankPaymentCsvURL": "$GT_BANK_PAYMENT_URL"}.items():
     c.execute("INSERT OR REPLACE INTO GT_System ([Key], Value) VALUES (?, ?)", (k, v))
 c.commit()
 PY

@@ -32,7 +32,11 @@ Public Class Camera
                 G.Clear(Color.Gray)
                 G.DrawString(OverlayText, New Font(FontFamily.GenericSansSerif, 14), Brushes.Yellow, 4, 450)
             End Using
-            Frame.Save(ImagePath, Imaging.ImageFormat.Jpeg)
+            ' Saved through a managed stream: the path is a device path (\SDMMC\...), which only the
+            ' runtime's file layer maps, not the native image library.
+            Using File As New IO.FileStream(ImagePath, IO.FileMode.Create)
+                Frame.Save(File, Imaging.ImageFormat.Jpeg)
+            End Using
         End Using
         Close()
     End Sub

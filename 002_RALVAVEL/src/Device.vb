@@ -118,8 +118,8 @@ Public Class Device
     End Function
 
     Public Shared Function ErrorLog(ByVal error_msg As String, Optional ByVal e As Exception = Nothing)
-        If System.IO.Directory.Exists("SDMMC\Error\") = False Then
-            System.IO.Directory.CreateDirectory("SDMMC\Error\")
+        If System.IO.Directory.Exists("\SDMMC\Error\") = False Then
+            System.IO.Directory.CreateDirectory("\SDMMC\Error\")
         End If
         ' One file name per minute. CreateText replaces an existing file, so logs written within
         ' the same minute overwrite each other.

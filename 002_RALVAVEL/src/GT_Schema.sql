@@ -7,7 +7,10 @@ CREATE TABLE IF NOT EXISTS GT_VehicleType (
 );
 
 CREATE TABLE IF NOT EXISTS GT_Disability (
-    [PlateNo] NVARCHAR(100)
+    [PlateNo] NVARCHAR(100),
+    [Special] BIT,
+    [EffDate] NVARCHAR(100),
+    [CancelDate] NVARCHAR(100)
 );
 
 CREATE TABLE IF NOT EXISTS GT_Holiday (
@@ -228,4 +231,66 @@ CREATE TABLE IF NOT EXISTS GT_Luye_Section (
 
 -- Tickets and plate checks
 
+-- Plate lists. GT_FreeCar_Area: the sections of each official car; GT_FreeCar_Journalist and
+-- GT_Luye_CitizenOffer: CarType M (motorcycle) or C (car); GT_DisabilityParkingSpace: a row per
+-- disability space, and a row with an empty ParkingSpaceNo for the section's other spaces, each
+-- with the free slots a day of a disability plate there; dates are yyyyMMdd.
+CREATE TABLE IF NOT EXISTS GT_WarnsPlate (
+    [PlateNo] NVARCHAR(100)
+);
+
+CREATE TABLE IF NOT EXISTS GT_FreeCar (
+    [PlateNo] NVARCHAR(100)
+);
+
+CREATE TABLE IF NOT EXISTS GT_FreeCar_Area (
+    [PlateNo] NVARCHAR(100),
+    [SectionID] NVARCHAR(100)
+);
+
+CREATE TABLE IF NOT EXISTS GT_FreeCar_Journalist (
+    [PlateNo] NVARCHAR(100),
+    [CarType] NVARCHAR(100)
+);
+
+CREATE TABLE IF NOT EXISTS GT_DisabilityParkingSpace (
+    [SectionID] NVARCHAR(100),
+    [ParkingSpaceNo] NVARCHAR(100),
+    [FreeSlot] INT
+);
+
+CREATE TABLE IF NOT EXISTS GT_TaxBureau (
+    [PlateNo] NVARCHAR(100),
+    [Message] NVARCHAR(400)
+);
+
+CREATE TABLE IF NOT EXISTS GT_Luye_CitizenOffer (
+    [PlateNo] NVARCHAR(100),
+    [CarType] NVARCHAR(100)
+);
+
+-- The audit slots (補格) of the audit tab.
+CREATE TABLE IF NOT EXISTS GT_Ticket2 (
+    [Barcode2] NVARCHAR(100),
+    [Slot] INT,
+    [StampDate] NVARCHAR(100),
+    [StampTime] INT,
+    [EmpID] NVARCHAR(100),
+    [MachineID] NVARCHAR(100)
+);
+
 -- Server downloads
+
+-- The Luye tickets (鹿野高台停車單) and the motorcycle sections (機車路段).
+CREATE TABLE IF NOT EXISTS GT_Luye_Ticket (
+    [Barcode2] NVARCHAR(100),
+    [SectionID] NVARCHAR(100),
+    [PlateNo] NVARCHAR(100),
+    [CarType] NVARCHAR(100),
+    [ParkingDate] DATETIME
+);
+
+CREATE TABLE IF NOT EXISTS GT_SectionMoto (
+    [RegionID] NVARCHAR(100),
+    [SectionID] NVARCHAR(100)
+);

@@ -71,8 +71,9 @@ Public Class GT_main
         ' Only the first paint queues PostStartInit on a pool thread and enables the form. The form
         ' is not disabled before it is first shown: under Mono a form shown disabled never takes
         ' menu clicks again. Menu handlers check GT.IsInitialized because that work may still be
-        ' running when the user clicks.
-        If first Then
+        ' running when the user clicks. A start that found no database has no GT: under Mono its
+        ' Application.Exit in Load does not stop the paint, so nothing is queued then.
+        If first And GT IsNot Nothing Then
             first = False
             'Starting DB Post Init Process
             ThreadPool.QueueUserWorkItem(Sub()

@@ -552,6 +552,63 @@ Partial Public Class PanelTicketClass
         TextBoxReplaceTicket3.Text = ""
     End Sub
 
+    ''' <summary>
+    ''' Turns the regular tickets whose second barcodes are in the three boxes into disability
+    ''' tickets, box 1 first, so the earlier time slots take the plate's disability allowance
+    ''' first. As in 身障新, a special disability plate is reported, a plate whose allowance on
+    ''' the space is used up today is refused, and the discount covers the stamped slots that the
+    ''' allowance left reaches. Each replaced ticket is saved, written to the ticket file and
+    ''' printed. An empty box is skipped; the boxes are cleared at the end.
+    ''' </summary>
+    Private Sub ButtonReplaceTicket_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonReplaceTicket.Click
+        ButtonReplaceTicket.Enabled = False
+        BarcodeScanner.EnableScanner(False)
+
+        For Each Barcode2 As String In New String() {TextBoxReplaceTicket1.Text, TextBoxReplaceTicket2.Text, TextBoxReplaceTicket3.Text}
+            If Barcode2 = "" Then Continue For
+
+            Dim Ticket As GT_DataSet.GT_TicketRow = GT.GetTicketByB2(Barcode2)
+            If Ticket Is Nothing Then
+                MsgBox("查無此單!" & System.Environment.NewLine & "單號:" & Barcode2)
+                Continue For
+            End If
+            If Ticket.RateType = GT_RateRule_RateType.Disability Then
+                MsgBox("此單已是身障單!" & System.Environment.NewLine & "單號:" & Barcode2)
+                Continue For
+            End If
+
+            If GT.CheckDisabilityCarPlateSpecial(Ticket.CarPlateNo) Then
+                MsgBox("此車牌為身障專用車牌！")
+            End If
+            Dim UsedSlot As Integer = GT.GetTicketDisabilitySlot(Ticket.SectionID, Ticket.ParkingSpaceNo, Ticket.CarPlateNo, Ticket.Barcode2)
+            Dim AllowedSlot As Integer = GT.GetSectionDisabilitySlot(Ticket.SectionID, Ticket.ParkingSpaceNo)
+            If UsedSlot >= AllowedSlot Then
+                MsgBox("此車牌此路段車格今天已優惠過，不可替換！" & System.Environment.NewLine & "單號:" & Barcode2)
+                Continue For
+            End If
+
+            ' The last stamped slot's time slot is found before the rate type changes, from the
+            ' rules the ticket was issued on.
+            Dim TimeSlot As Integer = GT.FindNextTimeSlot(Ticket) - 1
+            Ticket.RateType = GT_RateRule_RateType.Disability
+            Ticket.DiscountAmount = GT.CalculateDisabilityDiscount(Ticket.ParkingDate.ToString("yyyyMMdd"), CInt(Math.Floor(Ticket.ParkingDate.TimeOfDay.TotalMinutes)), GT.GetBlockID(Ticket.RegionID, Ticket.SectionID, Ticket.ParkingSpaceNo), TimeSlot, AllowedSlot - UsedSlot, Ticket.SectionID, Ticket.ParkingSpaceNo)
+            Ticket.SetWebserviceUploadedNull()
+            Try
+                GT.UpdateDB()
+                GT.WriteTicketToFile(Ticket)
+            Catch ex As Exception
+                MsgBox("錯誤發生，詳細請開" & Device.ErrorLog(GT.JoinTicketFieldData(Ticket), ex))
+            End Try
+            GT.PrintTicket(Ticket)
+        Next
+
+        TextBoxReplaceTicket1.Text = ""
+        TextBoxReplaceTicket2.Text = ""
+        TextBoxReplaceTicket3.Text = ""
+        ButtonReplaceTicket.Enabled = True
+        BarcodeScanner.EnableScanner(True)
+    End Sub
+
 #End Region
 
 #Region "Control Events"
