@@ -34,7 +34,7 @@ PY
 
 if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:99
-    pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1024x768x24 >/dev/null 2>&1 & sleep 1; }
+    pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1024x1200x24 >/dev/null 2>&1 & sleep 1; }
 fi
 cd /
 exec mono "$build/RALVAVEL.exe" "$@"

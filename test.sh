@@ -15,8 +15,10 @@ mkdir -p "$GT_PRINTER_DIR" /SDMMC
 touch "$GT_SCAN_FILE"
 . "$top/stubs/servers.sh"
 if [ -z "${DISPLAY:-}" ]; then
-    export DISPLAY=:98
-    Xvfb :98 -screen 0 1024x768x24 >/dev/null 2>&1 &
+    n=90
+    while [ -e "/tmp/.X$n-lock" ]; do n=$((n + 1)); done
+    export DISPLAY=":$n"
+    Xvfb "$DISPLAY" -screen 0 1024x1200x24 >/dev/null 2>&1 &
     xvfb=$!
     trap 'kill $xvfb' EXIT
     sleep 1

@@ -63,6 +63,7 @@ Partial Public Class GT_DataAccessClass
             Fill(GTData.GT_ParkingSpace, "SELECT * FROM GT_ParkingSpace")
             Fill(GTData.GT_Holiday, "SELECT * FROM GT_Holiday")
             Fill(GTData.GT_Employee, "SELECT * FROM GT_Employee")
+            Init_Luye_Info()
             TicketAdapter = CreateAdapter("GT_Ticket", "Barcode2")
             TicketAdapter.Fill(GTData.GT_Ticket)
         Catch ex As Exception

@@ -46,8 +46,8 @@ Public Class SettingsTests
                    Dim Labels As New List(Of String)
                    Dim Texts = Settings(Main, Sub(f)
                            For Attempt As Integer = 1 To 4
-                           f.ButtonChangeMachineID.PerformClick()
-                           Labels.Add(Main.GT.MachineID)
+                               f.ButtonChangeMachineID.PerformClick()
+                               Labels.Add(Main.GT.MachineID)
                            Next
                            Labels.Add(f.LabelMachineID.Text)
                            f.ButtonClose.PerformClick()
