@@ -30,8 +30,9 @@ runner="$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.cons
 passed=0; failed=0
 for dll in "$top"/build/tests/*/*.Tests.dll; do
     for test in $(csharp -e "foreach (var t in System.Reflection.Assembly.LoadFrom(\"$dll\").GetTypes()) foreach (var m in t.GetMethods()) foreach (var a in m.GetCustomAttributesData()) if (a.AttributeType.Name == \"FactAttribute\") System.Console.WriteLine(t.FullName + \".\" + m.Name);"); do
-        if (cd / && timeout 300 mono "$runner" "$dll" -noshadow -nologo -method "$test") > "$GT_TEST_RUN/out.txt" 2>&1 \
-            && grep -q "Total: 1, Errors: 0, Failed: 0, Skipped: 0" "$GT_TEST_RUN/out.txt"; then
+        # Judged by the runner's summary: Mono at times crashes while the process ends, after it.
+        (cd / && timeout 300 mono "$runner" "$dll" -noshadow -nologo -method "$test") > "$GT_TEST_RUN/out.txt" 2>&1
+        if grep -q "Total: 1, Errors: 0, Failed: 0, Skipped: 0" "$GT_TEST_RUN/out.txt"; then
             passed=$((passed + 1)); echo "PASS $test"
         else
             failed=$((failed + 1)); echo "FAIL $test"; grep -v "^ *at " "$GT_TEST_RUN/out.txt" | sed 's/^/    /'
