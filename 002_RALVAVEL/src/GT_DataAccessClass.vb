@@ -160,12 +160,18 @@ Partial Public Class GT_DataAccessClass
         End Using
     End Sub
 
+    ''' <summary>A command on the main database, its parameters given as name, value, name, value...</summary>
+    Private Function Command(ByVal SQL As String, ByVal NamesAndValues() As Object) As SqlCeCommand
+        Dim Cmd As New SqlCeCommand(SQL, CE_Connection)
+        For i As Integer = 0 To NamesAndValues.Length - 2 Step 2
+            Cmd.Parameters.AddWithValue(NamesAndValues(i), If(NamesAndValues(i + 1), DBNull.Value))
+        Next
+        Return Cmd
+    End Function
+
     ''' <summary>The first column of the first row, or Nothing when the query returns no row.</summary>
     Friend Function QueryValue(ByVal SQL As String, ByVal ParamArray NamesAndValues() As Object) As Object
-        Using Cmd As New SqlCeCommand(SQL, CE_Connection)
-            For i As Integer = 0 To NamesAndValues.Length - 2 Step 2
-                Cmd.Parameters.AddWithValue(NamesAndValues(i), If(NamesAndValues(i + 1), DBNull.Value))
-            Next
+        Using Cmd As SqlCeCommand = Command(SQL, NamesAndValues)
             Dim Value As Object = Cmd.ExecuteScalar()
             Return If(IsDBNull(Value), Nothing, Value)
         End Using
@@ -173,10 +179,7 @@ Partial Public Class GT_DataAccessClass
 
     Friend Function QueryTable(ByVal SQL As String, ByVal ParamArray NamesAndValues() As Object) As DataTable
         Dim Table As New DataTable
-        Using Cmd As New SqlCeCommand(SQL, CE_Connection)
-            For i As Integer = 0 To NamesAndValues.Length - 2 Step 2
-                Cmd.Parameters.AddWithValue(NamesAndValues(i), If(NamesAndValues(i + 1), DBNull.Value))
-            Next
+        Using Cmd As SqlCeCommand = Command(SQL, NamesAndValues)
             Using Adapter As New SqlCeDataAdapter(Cmd)
                 Adapter.Fill(Table)
             End Using
