@@ -75,14 +75,7 @@ Partial Public Class GT_DataAccessClass
     ''' <summary>The same into a table of another database; False on any failure, which changes nothing.</summary>
     Private Function DownloadTable(ByVal Conn As SqlCeConnection, ByVal TableName As String) As Boolean
         Try
-            Dim Rows As DataTable = GetServerData("SELECT * FROM " & TableName, TableName)
-            Using Trans = Conn.BeginTransaction()
-                Using Cmd As New SqlCeCommand("DELETE FROM " & TableName, Conn)
-                    Cmd.ExecuteNonQuery()
-                End Using
-                InsertRows(Conn, TableName, Rows.Rows.Cast(Of DataRow))
-                Trans.Commit()
-            End Using
+            ReplaceRows(Conn, TableName, GetServerData("SELECT * FROM " & TableName, TableName))
             Return True
         Catch ex As Exception
             Console.WriteLine("Download " & TableName & ": " & ex.ToString)
@@ -112,6 +105,17 @@ Partial Public Class GT_DataAccessClass
                 Cmd.ExecuteNonQuery()
             End Using
         Next
+    End Sub
+
+    ''' <summary>Replaces all rows of a table with the given ones, in one transaction.</summary>
+    Private Sub ReplaceRows(ByVal Conn As SqlCeConnection, ByVal TableName As String, ByVal Rows As DataTable)
+        Using Trans = Conn.BeginTransaction()
+            Using Cmd As New SqlCeCommand("DELETE FROM " & TableName, Conn)
+                Cmd.ExecuteNonQuery()
+            End Using
+            InsertRows(Conn, TableName, Rows.Rows.Cast(Of DataRow))
+            Trans.Commit()
+        End Using
     End Sub
 
     Public Function DownloadEmployee() As Boolean

@@ -246,13 +246,7 @@ Partial Public Class GT_DataAccessClass
 
     ''' <summary>Today's newest ticket (latest first slot) of the plate on the space, or Nothing.</summary>
     Public Function GetTicketByPlate(ByVal RegionID As String, ByVal SectionID As String, ByVal ParkingSpaceNo As String, ByVal CarPlateNo As String) As GT_DataSet.GT_TicketRow
-        Dim Found As GT_DataSet.GT_TicketRow = Nothing
-        For Each Ticket As GT_DataSet.GT_TicketRow In GTData.GT_Ticket
-            If Ticket.RowState <> DataRowState.Deleted AndAlso Ticket.ParkingDate.Date = Today AndAlso Ticket.RegionID = RegionID AndAlso Ticket.SectionID = SectionID AndAlso Ticket.ParkingSpaceNo = ParkingSpaceNo AndAlso Ticket.CarPlateNo = CarPlateNo Then
-                If Found Is Nothing OrElse Ticket.StartTime(1) > Found.StartTime(1) Then Found = Ticket
-            End If
-        Next
-        Return Found
+        Return NewestTicketToday(RegionID, SectionID, ParkingSpaceNo, CarPlateNo)
     End Function
 
     Public Function GetTicketByB2(ByVal Barcode2 As String) As GT_DataSet.GT_TicketRow

@@ -139,25 +139,16 @@ Partial Public Class GT_DataAccessClass
         Using Adapter As New SqlCeDataAdapter("SELECT * FROM " & TableName & " WHERE 1 = 0", CE_Connection)
             Adapter.Fill(Columns)
         End Using
-        Using Trans = CE_Connection.BeginTransaction()
-            Using Cmd As New SqlCeCommand("DELETE FROM " & TableName, CE_Connection)
-                Cmd.ExecuteNonQuery()
-            End Using
-            Do Until Reader.EndOfStream
-                Dim Fields() As String = Reader.ReadLine().Split(","c)
-                If Fields.Length < Columns.Columns.Count OrElse Fields(0).Trim = "" Then Continue Do
-                Dim Names As New List(Of String)
-                Using Cmd As New SqlCeCommand("", CE_Connection)
-                    For i As Integer = 0 To Columns.Columns.Count - 1
-                        Names.Add(Columns.Columns(i).ColumnName)
-                        Cmd.Parameters.AddWithValue("@p" & i, Fields(i).Trim)
-                    Next
-                    Cmd.CommandText = "INSERT INTO " & TableName & " (" & String.Join(", ", Names) & ") VALUES (" & String.Join(", ", Enumerable.Range(0, Names.Count).Select(Function(i) "@p" & i)) & ")"
-                    Cmd.ExecuteNonQuery()
-                End Using
-            Loop
-            Trans.Commit()
-        End Using
+        Dim Rows As New DataTable
+        For Each Column As DataColumn In Columns.Columns
+            Rows.Columns.Add(Column.ColumnName)
+        Next
+        Do Until Reader.EndOfStream
+            Dim Fields() As String = Reader.ReadLine().Split(","c)
+            If Fields.Length < Rows.Columns.Count OrElse Fields(0).Trim = "" Then Continue Do
+            Rows.Rows.Add(Fields.Take(Rows.Columns.Count).Select(Function(f) f.Trim).ToArray)
+        Loop
+        ReplaceRows(CE_Connection, TableName, Rows)
     End Sub
 
     ''' <summary>A command on the main database, its parameters given as name, value, name, value...</summary>
@@ -373,7 +364,7 @@ Partial Public Class GT_DataAccessClass
 
     ''' <summary>An employee listed in GT_StampTicketLock may continue tickets only by scanning their barcode.</summary>
     Public Function CheckStampTicketLock(ByVal EmpID As String) As Boolean
-        Return CInt(QueryValue("SELECT COUNT(*) FROM GT_StampTicketLock WHERE EmpID = @EmpID", "@EmpID", EmpID)) > 0
+        Return Listed("SELECT COUNT(*) FROM GT_StampTicketLock WHERE EmpID = @EmpID", "@EmpID", EmpID)
     End Function
 
     Public Sub Init_Luye_Info()
@@ -463,10 +454,18 @@ Partial Public Class GT_DataAccessClass
 
     ''' <summary>Today's newest ticket on the space, or Nothing.</summary>
     Public Function GetTicketByParkingSpace(ByVal RegionID As String, ByVal SectionID As String, ByVal ParkingSpaceNo As String) As GT_DataSet.GT_TicketRow
+        Return NewestTicketToday(RegionID, SectionID, ParkingSpaceNo, Nothing)
+    End Function
+
+    ''' <summary>
+    ''' Today's ticket on the space (of the plate, when one is given) with the latest first slot:
+    ''' follow-up tickets share their first ticket's parking date. Nothing when there is none.
+    ''' </summary>
+    Private Function NewestTicketToday(ByVal RegionID As String, ByVal SectionID As String, ByVal ParkingSpaceNo As String, ByVal CarPlateNo As String) As GT_DataSet.GT_TicketRow
         Dim Found As GT_DataSet.GT_TicketRow = Nothing
         For Each Ticket As GT_DataSet.GT_TicketRow In GTData.GT_Ticket
-            If Ticket.RowState <> DataRowState.Deleted AndAlso Ticket.ParkingDate.Date = Today AndAlso Ticket.RegionID = RegionID AndAlso Ticket.SectionID = SectionID AndAlso Ticket.ParkingSpaceNo = ParkingSpaceNo Then
-                If Found Is Nothing OrElse Ticket.S1_StartTime > Found.S1_StartTime Then Found = Ticket
+            If Ticket.RowState <> DataRowState.Deleted AndAlso Ticket.ParkingDate.Date = Today AndAlso Ticket.RegionID = RegionID AndAlso Ticket.SectionID = SectionID AndAlso Ticket.ParkingSpaceNo = ParkingSpaceNo AndAlso (CarPlateNo Is Nothing OrElse Ticket.CarPlateNo = CarPlateNo) Then
+                If Found Is Nothing OrElse Ticket.StartTime(1) > Found.StartTime(1) Then Found = Ticket
             End If
         Next
         Return Found

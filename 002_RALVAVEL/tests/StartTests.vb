@@ -50,6 +50,26 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub CsvPatchesLoadAsBankPaymentDataWhenNamedByTheUrlElseAsDisabilityData()
+        UI.Run(Sub()
+                   Dim Db As String = NewDatabase("INSERT INTO GT_System ([Key], Value) VALUES ('BankPaymentCsvURL', 'ftp://127.0.0.1/Bank.csv');")
+                   Dim Patch As String = IO.Path.Combine(IO.Path.GetDirectoryName(Db), "Patch")
+                   IO.Directory.CreateDirectory(Patch)
+                   IO.File.WriteAllText(IO.Path.Combine(Patch, "Bank.csv"), "BNK-0001" & vbCrLf & "BNK-0002" & vbCrLf)
+                   IO.File.WriteAllText(IO.Path.Combine(Patch, "Dis.csv"), "DIS-0001,1,20991231," & vbCrLf & "short,line" & vbCrLf)
+                   Using Answers As New Dialogs()
+                       StartMain()
+                       Assert.Contains("更新完畢，程式即將關閉！", Answers.Texts)
+                   End Using
+                   Assert.Empty(IO.Directory.GetFiles(Patch))
+                   Dim GT As New GT_DataAccessClass(Db)
+                   Assert.Equal(2, CInt(GT.QueryValue("SELECT COUNT(*) FROM GT_BankPayment")))
+                   Assert.Equal("DIS-0001", GT.QueryValue("SELECT PlateNo FROM GT_Disability WHERE EffDate = '20991231'"))
+                   Assert.Equal(1, CInt(GT.QueryValue("SELECT COUNT(*) FROM GT_Disability")))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub VersionShowsTheReleaseDate()
         UI.Run(Sub()
                    NewDatabase()
