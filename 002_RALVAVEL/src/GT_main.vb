@@ -22,6 +22,12 @@ Public Class GT_main
         Dim local_datafile_path As String
 
         AddHandler AppDomain.CurrentDomain.UnhandledException, AddressOf UnexpectedErrorHandling
+        ' An error in a handler of the message loop reaches Application.ThreadException instead: it
+        ' is logged the same way, and the program then ends as after an unhandled error.
+        AddHandler Application.ThreadException, Sub(s, a)
+                                                    UnexpectedErrorHandling(s, New UnhandledExceptionEventArgs(a.Exception, True))
+                                                    Application.Exit()
+                                                End Sub
         Device.BT_PowerEnable(True)
         Device.DisableGestures(Nothing, 256UL, 1UI)
 
@@ -65,6 +71,11 @@ Public Class GT_main
             WebserviceThreadTimer.Interval = 1 * 60 * 1000 '每隔一分鐘判斷下傳
             WebserviceThreadTimer.Enabled = True
         End If
+    End Sub
+    ' Under Mono, Application.Exit in Load disposes the form while Application.Run is still showing
+    ' it, and Run then asks a maximized form for its handle: a disposed form is shown as normal.
+    Private Sub GT_main_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        WindowState = FormWindowState.Normal
     End Sub
     Private Sub GT_main_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
 
@@ -204,12 +215,14 @@ Public Class GT_main
             MsgBox("GT_DataDir.txt讀取錯誤，無法取得GTT20.SDF系統資料檔及工作區所在路徑!")
             Device.USI_Unregister()
             Application.Exit()
+            Return ""
         End If
 
         If conf_txt_filepath = "" Then
             MsgBox("GT_DataDir.txt讀取錯誤，無法取得GTT20.SDF系統資料檔及工作區所在路徑!")
             Device.USI_Unregister()
             Application.Exit()
+            Return ""
         End If
 
         ' The shared data path is set before the test open, so it is assigned even when the open

@@ -1,7 +1,7 @@
 ''' <summary>
-''' The ticket panel: login (job 3), statistics (5), road selection (13), spaces and hardware keys
-''' (14), motorcycle mode (19), touch keypad (22), clock line (23), and scanning on the panel's tabs
-''' and in 設定 through the scanner stand-in (26).
+''' The ticket panel: login (job 3), statistics (5), the error log of a handler's error (12), road
+''' selection (13), spaces and hardware keys (14), motorcycle mode (19), touch keypad (22), clock line
+''' (23), and scanning on the panel's tabs and in 設定 through the scanner stand-in (26).
 ''' </summary>
 Public Class PanelTests
     Implements IDisposable
@@ -42,6 +42,19 @@ Public Class PanelTests
         Device.keybd_event(CByte(Key), 0, 0, 0)
     End Sub
 
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal Name As IntPtr) As IntPtr
+    Private Declare Function XTestFakeButtonEvent Lib "libXtst.so.6" (ByVal Display As IntPtr, ByVal Button As Integer, ByVal Press As Boolean, ByVal Delay As IntPtr) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal Display As IntPtr) As Integer
+
+    ''' <summary>A real click (XTest) in the middle of the control.</summary>
+    Private Sub Click(ByVal Target As Control)
+        Cursor.Position = Target.PointToScreen(New Drawing.Point(Target.Width \ 2, Target.Height \ 2))
+        Dim Display As IntPtr = XOpenDisplay(IntPtr.Zero)
+        XTestFakeButtonEvent(Display, 1, True, IntPtr.Zero)
+        XTestFakeButtonEvent(Display, 1, False, IntPtr.Zero)
+        XCloseDisplay(Display)
+    End Sub
+
     ''' <summary>A tap on a touch key: the key takes the focus, then is clicked.</summary>
     Private Sub Tap(ByVal Keypad As ControlTouchkey, ByVal Key As String)
         Dim Button As Button = Keypad.Controls.OfType(Of Button)().First(Function(b) b.Text = Key)
@@ -65,6 +78,28 @@ Public Class PanelTests
                    Assert.True(Main.PanelTicket.Visible)
                    Assert.Equal("停車開單(1001王小明)", Main.PanelTicket.LabelTicketIssueTitleBar.Text)
                    Assert.Same(Main.PanelTicket.TabPageSectionSelect, Main.PanelTicket.TabControlTicket.SelectedTab)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnErrorInAClickedHandlerIsLoggedUnderSDMMCErrorReportedAndEndsTheProgram()
+        UI.Run(Sub()
+                   ' No theft-car databases: 新單's stolen-car check cannot open them.
+                   Dim Ticket As PanelTicketClass = Panel("", "S01")
+                   Dim Main As GT_main = Global.RALVAVEL.My.MyProject.Forms.GT_main
+                   Main.Bounds = Screen.PrimaryScreen.WorkingArea
+                   Ticket.TextBoxParkSpace.Text = "0003"
+                   Ticket.TextBoxCarPlate.Text = "ABC-1234"
+                   If IO.Directory.Exists("/SDMMC/Error") Then IO.Directory.Delete("/SDMMC/Error", True)
+                   Using Answers As New Dialogs()
+                       Click(Ticket.ButtonNewTicket)
+                       Assert.True(WaitFor(Function() Main.IsDisposed), Answers.ToString)
+                       Dim Log As String = Answers.Texts.Single().Substring("錯誤發生，詳細請開".Length)
+                       Assert.Matches("^\\SDMMC\\Error\\\d{12}\.txt$", Log)
+                       Dim Lines As String() = IO.File.ReadAllLines(Log.Replace("\", "/"))
+                       Assert.Equal(GT_main.GTApplicationReleaseDate, Lines(0))
+                       Assert.StartsWith("The database file cannot be found", Lines(1))
+                   End Using
                End Sub)
     End Sub
 

@@ -1,4 +1,4 @@
-''' <summary>The settings dialog (job 4 without data update, ET and delete), the unhandled-error log (12), FormGTNote (24) and DesignerUtil (25).</summary>
+''' <summary>The settings dialog (job 4 without data update, ET and delete), FormGTNote (24) and DesignerUtil (25).</summary>
 Public Class SettingsTests
     Implements IDisposable
 
@@ -101,22 +101,6 @@ Public Class SettingsTests
                    Dim Up = Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces().Where(Function(n) n.OperationalStatus = Net.NetworkInformation.OperationalStatus.Up)
                    Assert.Equal("目前有效網路連線", Lines(0))
                    Assert.Equal(Up.Select(Function(n) n.Name), Lines.Skip(1).Select(Function(l) l.Split(" "c)(0)))
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub AnUnhandledErrorIsLoggedUnderSDMMCErrorAndReported()
-        UI.Run(Sub()
-                   NewDatabase()
-                   Dim Main As GT_main = StartMain()
-                   If IO.Directory.Exists("/SDMMC/Error") Then IO.Directory.Delete("/SDMMC/Error", True)
-                   Using Answers As New Dialogs()
-                       ' The runtime's own raise of AppDomain.UnhandledException.
-                       GetType(AppDomain).GetMethod("DoUnhandledException", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(UnhandledExceptionEventArgs)}, Nothing).Invoke(AppDomain.CurrentDomain, {New UnhandledExceptionEventArgs(New InvalidOperationException("boom"), True)})
-                       Dim Log As String = Answers.Texts.Single().Substring("錯誤發生，詳細請開".Length)
-                       Assert.Matches("^\\SDMMC\\Error\\\d{12}\.txt$", Log)
-                       Assert.Equal({GT_main.GTApplicationReleaseDate, "boom"}, IO.File.ReadAllLines(Log.Replace("\", "/")).Take(2))
-                   End Using
                End Sub)
     End Sub
 

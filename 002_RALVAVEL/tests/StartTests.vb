@@ -26,8 +26,8 @@ Public Class StartTests
                    NewDatabase()
                    IO.File.WriteAllText(IO.Path.Combine(AppDir, "GT_DataDir.txt"), "")
                    Using Answers As New Dialogs()
-                       Dim Main As GT_main = StartMain()
-                       Assert.StartsWith("GT_DataDir.txt讀取錯誤", Answers.Texts(0))
+                       Dim Main As GT_main = RunMain()
+                       Assert.Equal({"GT_DataDir.txt讀取錯誤，無法取得GTT20.SDF系統資料檔及工作區所在路徑!"}, Answers.Texts)
                        Assert.Null(Main.GT)
                    End Using
                End Sub)
@@ -41,8 +41,8 @@ Public Class StartTests
                    IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Patch))
                    IO.File.WriteAllText(Patch, "UPDATE GT_System SET Value = 'P9' WHERE [Key] = 'MachineID';" & vbCrLf)
                    Using Answers As New Dialogs()
-                       Dim Main As GT_main = StartMain()
-                       Assert.Contains("更新完畢，程式即將關閉！", Answers.Texts)
+                       RunMain()
+                       Assert.Equal({Patch & "資料更改!", "更新完畢，程式即將關閉！"}, Answers.Texts)
                        Assert.False(IO.File.Exists(Patch))
                        Assert.Equal("P9", New GT_DataAccessClass(Db).MachineID)
                    End Using
@@ -58,7 +58,7 @@ Public Class StartTests
                    IO.File.WriteAllText(IO.Path.Combine(Patch, "Bank.csv"), "BNK-0001" & vbCrLf & "BNK-0002" & vbCrLf)
                    IO.File.WriteAllText(IO.Path.Combine(Patch, "Dis.csv"), "DIS-0001,1,20991231," & vbCrLf & "short,line" & vbCrLf)
                    Using Answers As New Dialogs()
-                       StartMain()
+                       RunMain()
                        Assert.Contains("更新完畢，程式即將關閉！", Answers.Texts)
                    End Using
                    Assert.Empty(IO.Directory.GetFiles(Patch))

@@ -121,21 +121,27 @@ Public Module TestData
         Return Db
     End Function
 
-    '''
     ''' <summary>
     ''' The program's main window as it starts (the default instance the panels reach by name),
-    ''' after its first paint; a start that exits (Application.Exit in Load) disposes it.
+    ''' after its first paint.
     ''' </summary>
     Public Function StartMain() As GT_main
         Dim Main As GT_main = Global.RALVAVEL.My.MyProject.Forms.GT_main
-        Try
-            Main.Show()
-        Catch ex As ObjectDisposedException
-            Return Main
-        End Try
+        Main.Show()
         If Main.GT Is Nothing Then Return Main
         WaitFor(Function() Main.IsDisposed OrElse (Main.Enabled AndAlso Main.GT IsNot Nothing AndAlso Main.GT.IsInitialized))
         Return Main
+    End Function
+
+    ''' <summary>
+    ''' Runs the program as its start command does (its entry point, Application.Run of the main
+    ''' window) until it ends, and checks that no error was logged; the main window it ran.
+    ''' </summary>
+    Public Function RunMain() As GT_main
+        If IO.Directory.Exists("/SDMMC/Error") Then IO.Directory.Delete("/SDMMC/Error", True)
+        GetType(GT_main).Assembly.EntryPoint.Invoke(Nothing, Nothing)
+        Assert.False(IO.Directory.Exists("/SDMMC/Error"), "An error was logged.")
+        Return Global.RALVAVEL.My.MyProject.Forms.m_GT_main
     End Function
 
     ''' <summary>Closes the main window, so the next test starts the program anew.</summary>
