@@ -34,7 +34,9 @@ PY
 
 if [ -z "${DISPLAY:-}" ]; then
     export DISPLAY=:99
-    pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1024x1200x24 >/dev/null 2>&1 & sleep 1; }
+    # A window manager on it, so that the maximized windows fill the screen as on the handheld.
+    pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1024x1200x24 >/dev/null 2>&1 & sleep 1;
+        matchbox-window-manager -use_titlebar no >/dev/null 2>&1 & }
 fi
 cd /
 exec mono "$build/RALVAVEL.exe" "$@"
