@@ -29,10 +29,14 @@ runner="$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.cons
 # Application.Exit, which ends the WinForms state of the process they run in.
 passed=0; failed=0
 for dll in "$top"/build/tests/*/*.Tests.dll; do
-    for test in $(csharp -e "foreach (var t in System.Reflection.Assembly.LoadFrom(\"$dll\").GetTypes()) foreach (var m in t.GetMethods()) foreach (var a in m.GetCustomAttributesData()) if (a.AttributeType.Name == \"FactAttribute\") System.Console.WriteLine(t.FullName + \".\" + m.Name);"); do
-        # Judged by the runner's summary: Mono at times crashes while the process ends, after it.
-        (cd / && timeout 300 mono "$runner" "$dll" -noshadow -nologo -method "$test") > "$GT_TEST_RUN/out.txt" 2>&1
-        if grep -q "Total: 1, Errors: 0, Failed: 0, Skipped: 0" "$GT_TEST_RUN/out.txt"; then
+    for test in $(csharp -e "foreach (var t in System.Reflection.Assembly.LoadFrom(\"$dll\").GetTypes()) foreach (var m in t.GetMethods()) foreach (var a in m.GetCustomAttributesData()) if (a.AttributeType.Name == \"FactAttribute\" || a.AttributeType.Name == \"TheoryAttribute\") System.Console.WriteLine(t.FullName + \".\" + m.Name);"); do
+        # Judged by the runner's summary: Mono at times crashes while the process ends, after it
+        # or, more rarely, before it. A run with neither a summary nor a [FAIL] is run once more.
+        for run in 1 2; do
+            (cd / && timeout 300 mono "$runner" "$dll" -noshadow -nologo -method "$test") > "$GT_TEST_RUN/out.txt" 2>&1
+            grep -q "Total: \|\[FAIL\]" "$GT_TEST_RUN/out.txt" && break
+        done
+        if grep -q "Total: [1-9][0-9]*, Errors: 0, Failed: 0, Skipped: 0" "$GT_TEST_RUN/out.txt"; then
             passed=$((passed + 1)); echo "PASS $test"
         else
             failed=$((failed + 1)); echo "FAIL $test"; grep -v "^ *at " "$GT_TEST_RUN/out.txt" | sed 's/^/    /'

@@ -47,7 +47,8 @@ if ! gt_port_open "$gt_ws_port"; then
     sed "s#<add key=\"Password\" value=\"[^\"]*\" />#<add key=\"Password\" value=\"$GT_WS_PASSWORD\" />#" "$gt_stubs/PDAService/web.config" > "$GT_WS_DIR/web.config"
     gt_make_db "$gt_stubs/PDAService/server.sql" "$GT_WS_DB"
     mcs -nologo -r:System.Web.dll -out:"$GT_WS_DIR/bin/PDAServiceHost.exe" "$gt_stubs/PDAService/WebHost.cs"
-    (cd "$GT_WS_DIR" && setsid mono bin/PDAServiceHost.exe 127.0.0.1 "$gt_ws_port" /GT/ws "$GT_WS_DIR" >"$GT_RUN/ws.log" 2>&1 < /dev/null &)
+    # Only the host runs in the background: no shell is left holding the caller's output open.
+    (cd "$GT_WS_DIR" && { setsid mono bin/PDAServiceHost.exe 127.0.0.1 "$gt_ws_port" /GT/ws "$GT_WS_DIR" >"$GT_RUN/ws.log" 2>&1 < /dev/null & })
     # The first request compiles the service; done here, the program's first call is quick.
     gt_wait_port "$gt_ws_port" && timeout 120 bash -c 'exec 3<>"/dev/tcp/127.0.0.1/$1"; printf "GET /GT/ws/PDAService.asmx HTTP/1.0\r\nHost: 127.0.0.1\r\n\r\n" >&3; cat <&3 >/dev/null' - "$gt_ws_port" || true
 fi
