@@ -18,7 +18,7 @@ if [ -z "${DISPLAY:-}" ]; then
     n=90
     while [ -e "/tmp/.X$n-lock" ]; do n=$((n + 1)); done
     export DISPLAY=":$n"
-    Xvfb "$DISPLAY" -screen 0 1024x1200x24 >/dev/null 2>&1 &
+    Xvfb "$DISPLAY" -screen 0 1024x1200x24 -noreset >/dev/null 2>&1 &
     xvfb=$!
     trap 'kill $xvfb' EXIT
     sleep 1
