@@ -134,13 +134,14 @@ namespace GT_SQLite
 		/// <summary>
 		/// Returns one shared connection that stays unopened until a command runs; the path is
 		/// fixed on the first call, so changing DataPath later has no effect until CloseSQLite
-		/// clears the cached string.
+		/// clears the cached string. A missing database fails to open and is not created, so a
+		/// lookup leaves no empty file that DBDecompress would take for the database.
 		/// </summary>
 		public static DbConnection OpenSQLite()
 		{
 			if (_ConnectionString == String.Empty)
 			{
-				_ConnectionString = String.Format("Data Source={0}\\GT_Theft\\GT_Theft.db", DataPath);
+				_ConnectionString = String.Format("Data Source={0}\\GT_Theft\\GT_Theft.db;FailIfMissing=True", DataPath);
 			}
 			if (_SQLiteConn == null)
 			{
@@ -291,6 +292,7 @@ namespace GT_SQLite
 			int cnt = 0;
 			int count = 4096;
 			byte[] data = new byte[4096];
+			string partialFileName = null;
 			try
 			{
 				/*判斷目檔案錄是否存在, 如果不存在的話則新建這個目錄*/
@@ -301,10 +303,11 @@ namespace GT_SQLite
 				}
 				using (FileStream inFile = new FileStream(strCompressFileName, FileMode.Open, FileAccess.Read, FileShare.Read))
 				{
-					// FileMode.Create overwrites any existing output; a failed decompression can
-					// leave a partial file behind, which DBDecompress will then treat as present.
+					// FileMode.Create overwrites any existing output; a failed decompression
+					// deletes the partial file, so DBDecompress does not treat it as present.
 					using (FileStream outFile = new FileStream(strDecompressFileName, FileMode.Create, FileAccess.Write, FileShare.None))
 					{
+						partialFileName = strDecompressFileName;
 						// Leaving inFile open is fine here because the outer using disposes it.
 						using (GZipStream zipStream = new GZipStream(inFile, CompressionMode.Decompress, true))
 						{
@@ -328,6 +331,7 @@ namespace GT_SQLite
 			catch (Exception ex)
 			{
 				Console.WriteLine(string.Format("Error： {0}", ex.ToString()));
+				if (partialFileName != null) File.Delete(partialFileName);
 			}
 			finally
 			{
@@ -390,6 +394,7 @@ namespace GT_SQLite
 			int cnt = 0;
 			int count = 4096;
 			byte[] data = new byte[4096];
+			string partialFileName = null;
 			try
 			{
 				/*判斷目檔案錄是否存在, 如果不存在的話則新建這個目錄*/
@@ -402,6 +407,7 @@ namespace GT_SQLite
 				{
 					using (FileStream outFile = new FileStream(strDecompressFileName, FileMode.Create, FileAccess.Write, FileShare.None))
 					{
+						partialFileName = strDecompressFileName;
 						using (DeflateStream zipStream = new DeflateStream(inFile, CompressionMode.Decompress, true))
 						{
 							do
@@ -423,6 +429,7 @@ namespace GT_SQLite
 			catch (Exception ex)
 			{
 				Console.WriteLine(string.Format("Error： {0}", ex.ToString()));
+				if (partialFileName != null) File.Delete(partialFileName);
 			}
 			finally
 			{

@@ -82,6 +82,19 @@ namespace GT_SQLite.Tests
 			Assert.False(Utils.CheckTheftPlate(null));
 		}
 
+		[Fact] // job 28: a corrupt archive leaves no database behind, so the next run unpacks again
+		public void ACorruptArchiveLeavesNoDatabaseAndTheNextRunUnpacksAgain()
+		{
+			File.WriteAllText(Path.Combine(dir, "GT_Theft.gz"), "not a gzip file");
+			Utils.DBDecompress(null);
+			Assert.False(Utils.CheckTheftPlate("ABC-1234"));
+			Assert.False(File.Exists(Db));
+
+			MakeTheftGz("ABC-1234");
+			Utils.DBDecompress(null);
+			Assert.True(Utils.CheckTheftPlate("ABC-1234"));
+		}
+
 		[Fact] // job 28: a duplicate plate makes the unique index fail; DBIndex only logs it
 		public void DuplicatePlateLeavesNoIndexAndLookupsStillWork()
 		{

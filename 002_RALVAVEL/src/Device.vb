@@ -121,12 +121,12 @@ Public Class Device
         If System.IO.Directory.Exists("\SDMMC\Error\") = False Then
             System.IO.Directory.CreateDirectory("\SDMMC\Error\")
         End If
-        ' One file name per minute. CreateText replaces an existing file, so logs written within
-        ' the same minute overwrite each other.
+        ' One file name per minute. Logs written within the same minute are appended to it.
         Dim sErrPath As String = "\SDMMC\Error\" & Now.ToString("yyyyMMddHHmm") & ".txt"
-        Dim sw = System.IO.File.CreateText(sErrPath)
+        Dim sw = System.IO.File.AppendText(sErrPath)
         Try
             sw.WriteLine("發行日:2022/04/28_台東版")
+            sw.WriteLine(error_msg)
             If e IsNot Nothing Then
                 sw.WriteLine(e.Message)
                 sw.WriteLine(e.StackTrace)

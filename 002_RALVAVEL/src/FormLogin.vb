@@ -13,11 +13,13 @@ Public Class FormLogin
         Dim Username As String = TextBoxEmployeeNumber.Text
         Dim Password As String = TextBoxPassword.Text
 
-        ' Polls every 500 ms until the data layer reports ready, disabling the form during each
-        ' sleep; the loop only ends once IsInitialized is true.
+        ' Polls every 50 ms until the data layer reports ready, disabling the form during each
+        ' wait, in which the pending messages are handled; the loop only ends once IsInitialized
+        ' is true.
         While (GT.IsInitialized = False)
             Me.Enabled = False
-            System.Threading.Thread.Sleep(500)
+            Application.DoEvents()
+            System.Threading.Thread.Sleep(50)
             Me.Enabled = True
         End While
 

@@ -179,9 +179,10 @@ Public Class FormSetting
     End Sub
 
     Private Sub ButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClose.Click
-        ' The scanner is disabled before the field is cleared. The timer is stopped so the label
-        ' is no longer refreshed. DialogResult.OK then closes the form.
+        ' The scanner is disabled and its handler removed before the field is cleared. The timer is
+        ' stopped so the label is no longer refreshed. DialogResult.OK then closes the form.
         BarcodeScanner.EnableScanner(False)
+        RemoveHandler BarcodeScanner.OnGetBarcodeEvent, AddressOf BarcodeScanner_OnGetBarcodeEvent
         BarcodeScanner = Nothing
         Timer.Enabled = False
     End Sub

@@ -39,6 +39,7 @@ Public Class GT_main
             Else
                 Device.USI_Unregister()
                 Application.Exit()
+                Return
             End If
         End Try
         BarcodeScanner.EnableScanner(False)
@@ -54,6 +55,7 @@ Public Class GT_main
                 MsgBox("GT系統資料檔讀取錯誤:" & ex.Message & ex.StackTrace)
                 Device.USI_Unregister()
                 Application.Exit()
+                Return
             End Try
 
             'Add Here for DB Structure upgrade
@@ -142,6 +144,7 @@ Public Class GT_main
                     MsgBox(target_file.FullName & "資料更改!")
                 Next
             Catch ex As Exception
+                If tr IsNot Nothing Then tr.Close()
                 MsgBox("錯誤:" & ex.Message)
             End Try
         End If
@@ -190,6 +193,7 @@ Public Class GT_main
                     System.IO.File.Delete(target_file.FullName)
                 Next
             Catch ex As Exception
+                If e IsNot Nothing Then e.Close()
                 MsgBox("錯誤:" & ex.Message)
             End Try
         End If
@@ -311,6 +315,7 @@ Public Class GT_main
         'ShowDialog的結果保存在form_login_result實為相同情事，無需使用
         Dim dig As New FormLogin(GT)
         Dim form_login_result As DialogResult = dig.ShowDialog()
+        dig.Dispose()
 
         If form_login_result = DialogResult.OK Then
             If GT.LoginStatus Then
@@ -625,8 +630,15 @@ Public Class GT_main
         ' immediately, unlike Patch folder files, which run at startup.
         new_employee_stream = GT.DownloadPatch()
         If new_employee_stream IsNot Nothing Then
-            GT.RunSQL(new_employee_stream)
-            new_employee_stream.Close()
+            Try
+                GT.RunSQL(new_employee_stream)
+            Catch ex As Exception
+                MsgBox("資料更新檔更新發生錯誤:" & ex.Message)
+                Me.Enabled = True
+                Return
+            Finally
+                new_employee_stream.Close()
+            End Try
         End If
 
         Me.Controls.Remove(hint_display)

@@ -36,6 +36,7 @@ Public Class LHP30B_Printer
                 R = New StreamReader(GetAppPath() & "\Ticket20.txt")
         End Select
         pTemplate = R.ReadToEnd()
+        R.Close()
         ' Template line breaks are dropped, so only '#' marks lines: "A#B" prints as "A", CRLF,
         ' "B", CRLF.
         pTemplate = pTemplate.Replace(Environment.NewLine, "")
@@ -74,6 +75,7 @@ Public Class LHP30B_Printer
         Return True
 
     End Function
+    <Runtime.CompilerServices.MethodImpl(Runtime.CompilerServices.MethodImplOptions.Synchronized)>
     Private Sub ResetSocket()
         If PrinterMacAddress = "" Then
         Else

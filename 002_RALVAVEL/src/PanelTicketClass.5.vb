@@ -100,7 +100,7 @@ Partial Public Class PanelTicketClass
         If PLateStr = "T" Then
             MsgBox("此車號為註銷牌照車輛，不開單請回報主管！" & Environment.NewLine _
                    & "車號：" & TextBoxCarPlate.Text & Environment.NewLine _
-                   & "郵遞區號：" & CheckArr(1))
+                   & "郵遞區號：" & tmpStr)
             Exit Sub
         End If
         '查竊盜警政單位該車號是否為失竊車輛, true 表示失竊車輛
@@ -335,7 +335,7 @@ Partial Public Class PanelTicketClass
                 ElseIf TextBoxCarPlate.Text.Length = 8 And Not TextBoxCarPlate.Text.Contains("軍") Then
                     For CharIndex = 0 To 2
                         CharMatches = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(CharIndex, 1))
-                        If CharMatches.Count < 0 Or Not IsNumeric(TextBoxCarPlate.Text.Substring(4, 4)) Then
+                        If CharMatches.Count = 0 Or Not IsNumeric(TextBoxCarPlate.Text.Substring(4, 4)) Then
                             MsgBox("車牌格式不正確!")
                             ButtonDisability.Enabled = True
                             BarcodeScanner.EnableScanner(True)

@@ -79,7 +79,7 @@ Partial Public Class PanelTicketClass
                     GT.UpdateDB()
                     GT.WriteTicketToFile(Ticket)
                 Catch ex As Exception
-                    MsgBox("錯誤發生，詳細請開" & Device.ErrorLog(GT.JoinTicketFieldData(Ticket), Nothing))
+                    MsgBox("錯誤發生，詳細請開" & Device.ErrorLog(GT.JoinTicketFieldData(Ticket), ex))
                 End Try
             Case MsgBoxResult.Cancel
                 Me.TopLevelControl.Enabled = True

@@ -174,12 +174,13 @@ Partial Public Class PanelTicketClass
         CardNo = TextBoxParkSpace.Text
         CardNo = GT.GetFullParkingSpaceID(RegionID, SectionID, CardNo)
         ' An empty result means the typed number is not a space in this section; the typed text
-        ' stays and the status turns red.
+        ' stays and the status turns red. A valid space clears the status.
         If CardNo = "" Then
             LabelSpaceStatus.Text = "無效格"
             LabelSpaceStatus.ForeColor = Color.Red
         Else
             TextBoxParkSpace.Text = CardNo
+            LabelSpaceStatus.Text = ""
         End If
     End Sub
 
@@ -360,6 +361,7 @@ Partial Public Class PanelTicketClass
                 ' road selection.
                 If ComboBoxParkSections.Items.Count = 0 Then
                     TabControlTicket.SelectedIndex = 0
+                    Exit Sub
                 End If
                 BarcodeScanner.EnableScanner(True)
             Case 2  '驗票開單

@@ -82,6 +82,35 @@ Public Class PanelTests
     End Sub
 
     <Fact>
+    Public Sub LoginClickedBeforeTheDataIsReadWaitsForItWhileTheDialogKeepsRunning()
+        UI.Run(Sub()
+                   NewDatabase()
+                   Dim Main As GT_main = StartMain()
+                   Main.GT.IsInitialized = False
+                   Dim Ticks As Integer = 0, TicksWhileWaiting As Integer = -1
+                   Using Beat As New Timer With {.Interval = 20}
+                       AddHandler Beat.Tick, Sub() Ticks += 1
+                       Beat.Start()
+                       Using Answers As New Dialogs(Acting(Of FormLogin)(Sub(f)
+                               f.TextBoxEmployeeNumber.Text = "1001"
+                               f.TextBoxPassword.Text = "1234"
+                               Ticks = 0
+                               Threading.ThreadPool.QueueUserWorkItem(Sub()
+                                                                          Threading.Thread.Sleep(1000)
+                                                                          TicksWhileWaiting = Ticks
+                                                                          Main.GT.IsInitialized = True
+                                                                      End Sub)
+                               f.ButtonLogin.PerformClick()
+                           End Sub))
+                           Main.MainMenuItemLogin.PerformClick()
+                       End Using
+                   End Using
+                   Assert.True(TicksWhileWaiting > 0, "No message was handled while the login waited.")
+                   Assert.True(Main.PanelTicket.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnErrorInAClickedHandlerIsLoggedUnderSDMMCErrorReportedAndEndsTheProgram()
         UI.Run(Sub()
                    ' No theft-car databases: 新單's stolen-car check cannot open them.
@@ -98,7 +127,8 @@ Public Class PanelTests
                        Assert.Matches("^\\SDMMC\\Error\\\d{12}\.txt$", Log)
                        Dim Lines As String() = IO.File.ReadAllLines(Log.Replace("\", "/"))
                        Assert.Equal(GT_main.GTApplicationReleaseDate, Lines(0))
-                       Assert.StartsWith("The database file cannot be found", Lines(1))
+                       Assert.Equal("UnexpectedCrash", Lines(1))
+                       Assert.StartsWith("The database file cannot be found", Lines(2))
                    End Using
                End Sub)
     End Sub
@@ -180,6 +210,10 @@ Public Class PanelTests
                    Ticket.TextBoxParkSpace.Text = "21"
                    Ticket.TextBoxCarPlate.Focus()
                    Assert.Equal("21 無效格", Ticket.TextBoxParkSpace.Text & " " & Ticket.LabelSpaceStatus.Text)
+                   Ticket.TextBoxParkSpace.Focus()
+                   Ticket.TextBoxParkSpace.Text = "7"
+                   Ticket.TextBoxCarPlate.Focus()
+                   Assert.Equal("0007 ", Ticket.TextBoxParkSpace.Text & " " & Ticket.LabelSpaceStatus.Text)
                End Sub)
     End Sub
 

@@ -108,6 +108,26 @@ Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub AServerPatchThatFailsStopsTheUpdateWithItsMessage()
+        UI.Run(Sub()
+                   ServerDatabase()
+                   Dim ServerDb As String = Env("GT_WS_DB", "/tmp/gt-run/ws/server.db")
+                   Exec(ServerDb, "INSERT INTO GT_Patch VALUES (2, 'ALL', 'UPDATE GT_NoSuchTable SET A = 1;')")
+                   Try
+                       If IO.Directory.Exists("/SDMMC/Error") Then IO.Directory.Delete("/SDMMC/Error", True)
+                       Dim Main As GT_main = StartMain()
+                       Using Answers As Dialogs = InSettings(Main, Sub(f) f.ButtonDataUpdate.PerformClick(), MsgBoxResult.Yes)
+                           Assert.StartsWith("資料更新檔更新發生錯誤", Answers.Texts.Last)
+                       End Using
+                       Assert.True(Main.Enabled)
+                       Assert.False(IO.Directory.Exists("/SDMMC/Error"), "An error was logged.")
+                   Finally
+                       Exec(ServerDb, "DELETE FROM GT_Patch WHERE PatchID = 2")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AWrongPasswordIsRefusedAndTheUpdateStopsAtTheFirstTable()
         UI.Run(Sub()
                    Dim Db As String = ServerDatabase("UPDATE GT_System SET Value = 'wrong' WHERE [Key] = 'WebServicePassword';")

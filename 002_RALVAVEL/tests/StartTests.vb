@@ -34,6 +34,38 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AnUnreadableDatabaseGivesItsMessageAndTheProgramExits()
+        UI.Run(Sub()
+                   Dim Db As String = NewDatabase()
+                   IO.File.WriteAllText(Db, "not a database")
+                   Using Answers As New Dialogs()
+                       Dim Main As GT_main = RunMain()
+                       Assert.StartsWith("GT系統資料檔讀取錯誤:", Answers.Texts.Single())
+                       Assert.Null(Main.GT)
+                   End Using
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NoScannerAnsweredNoToTheResetEndsTheStart()
+        UI.Run(Sub()
+                   NewDatabase()
+                   ' The scanner stand-in has no scanner when it is given no scan file.
+                   Dim ScanFile As String = Environment.GetEnvironmentVariable("GT_SCAN_FILE")
+                   Environment.SetEnvironmentVariable("GT_SCAN_FILE", Nothing)
+                   Try
+                       Using Answers As New Dialogs(MsgBoxResult.No)
+                           Dim Main As GT_main = RunMain()
+                           Assert.Equal({"無法啟動條碼模組, 是否重置重置PDA?"}, Answers.Texts)
+                           Assert.Null(Main.BarcodeScanner)
+                       End Using
+                   Finally
+                       Environment.SetEnvironmentVariable("GT_SCAN_FILE", ScanFile)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SqlPatchInThePatchFolderRunsOnceAndIsDeleted()
         UI.Run(Sub()
                    Dim Db As String = NewDatabase()

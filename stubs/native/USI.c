@@ -3,6 +3,7 @@
  * on Linux under Mono. There is no scanner: each complete line appended to the file
  * named by $GT_SCAN_FILE after USI_Register is one read, delivered like the real
  * engine with PostMessageW (from libcoredll.so, whose queue MessageWindow drains).
+ * Without $GT_SCAN_FILE the scanner module is missing: USI_Register fails.
  * Settings are only kept in memory, and saved to or loaded from "key=value" files.
  */
 #define _POSIX_C_SOURCE 200809L
@@ -210,11 +211,13 @@ int USI_Register(void *hwnd, unsigned msgId)
     struct stat st;
     pthread_t thread;
 
+    if (!file || !file[0])
+        return 0;
     pthread_mutex_lock(&lock);
     window = hwnd;
     messageId = msgId;
     free(scanFile);
-    scanFile = file && file[0] ? strdup(file) : NULL;
+    scanFile = strdup(file);
     scanPos = scanFile && stat(scanFile, &st) == 0 ? (long)st.st_size : 0;
     pending = 0;
     dataLen = 0;
