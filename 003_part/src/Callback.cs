@@ -27,7 +27,7 @@ internal class Callback : MessageWindow
 
     //////////////////////////////////////////////////////////////////////
 
-    #region Overrided members
+    #region Overridden members
 
     protected override void WndProc(ref Message m)
     {

@@ -110,7 +110,7 @@ public class Scanner
         // The window must exist before registering, because its handle is what the driver posts
         // WM_USI to.
         msgUSI = new Callback(this);
-        if (USI_Register(msgUSI.Hwnd, (uint)Callback.WM_USI) == 0)
+        if (USI_Register(msgUSI.Hwnd, Callback.WM_USI) == 0)
             throw new ApplicationException("USI register failed!");
 
         // The scanner starts disabled; callers must call Open or EnableScanner(true) before any
@@ -193,7 +193,7 @@ public class Scanner
         soundFileName = sFileName.ToString();
         // The driver's int is cast without a range check, so an unknown value gives an undefined
         // EchoMode.
-        return (Scanner.EchoMode)nRet;
+        return (EchoMode)nRet;
     }
 
     /// <summary>
@@ -202,11 +202,7 @@ public class Scanner
     /// <returns>Current terminator char after decoding barcode data.</returns>
     public TerminatorType GetTerminator()
     {
-        int _nRet;
-        
-        _nRet = USI_GetTerminator();
-
-        return (TerminatorType)_nRet;
+        return (TerminatorType)USI_GetTerminator();
     }
 
     /// <summary>
@@ -251,23 +247,21 @@ public class Scanner
 
     #region Internal Method(s)
 
-    internal void OnUSI(IntPtr wpa, IntPtr lpa)
+    internal void OnUSI(IntPtr wParam, IntPtr lParam)
     {
         // wParam holds the notification code. Codes not listed here are ignored.
-        switch (wpa.ToInt32())
+        switch (wParam.ToInt32())
         {
             case SM_IMAGEREADY:
                 if (null != OnImageReadyEvent)
                 {
-                    EventArgs e = new EventArgs();
-                    OnImageReadyEvent(this, e);
+                    OnImageReadyEvent(this, EventArgs.Empty);
                 }
                 break;
             case SM_PROGRESS_IMAGE:
                 if (null != OnImageProgressEvent)
                 {
-                    ImageProgressEventArgs e = new ImageProgressEventArgs(lpa.ToInt32());
-                    OnImageProgressEvent(this, e);
+                    OnImageProgressEvent(this, new ImageProgressEventArgs(lParam.ToInt32()));
                 }
                 break;
             case SM_ERROR_SYS:
@@ -307,27 +301,24 @@ public class Scanner
                     // Read is acknowledged before conversion and before handlers run, so an
                     // exception in a handler does not stop the acknowledgement.
                     USI_ReadOK();
-                    StringBuilder sb1 = new StringBuilder(pData.Length);
+                    StringBuilder sbData = new StringBuilder(pData.Length);
                     // Converts through the system ANSI code page. The whole 255-byte buffer is
                     // converted, so NUL padding can follow the data; BarcodeTrim removes it.
-                    MultiByteToWideChar(CP_ACP, 0, pData, pData.Length, sb1, sb1.Capacity);
-                    StringBuilder sb2 = new StringBuilder(64);
+                    MultiByteToWideChar(CP_ACP, 0, pData, pData.Length, sbData, sbData.Capacity);
+                    StringBuilder sbName = new StringBuilder(64);
                     // 64-character buffer for the symbology name returned by the driver.
-                    USI_GetBarcodeName(nType, sb2, (uint)sb2.Capacity);
+                    USI_GetBarcodeName(nType, sbName, (uint)sbName.Capacity);
 
                     if (null != OnGetBarcodeEvent)
                     {
-                        GetBarcodeEventArgs Arg;
-                        Arg = new GetBarcodeEventArgs(sb1.ToString(), nType, sb2.ToString());
-                        OnGetBarcodeEvent(this, Arg);
+                        OnGetBarcodeEvent(this, new GetBarcodeEventArgs(sbData.ToString(), nType, sbName.ToString()));
                     }
                 }
                 break;
             case SM_TRIGGER:
                 if (null != OnImageTriggerEvent)
                 {
-                    EventArgs e = new EventArgs();
-                    OnImageTriggerEvent(this, e);
+                    OnImageTriggerEvent(this, EventArgs.Empty);
                 }
                 break;
         }
