@@ -167,11 +167,10 @@ namespace GT_SQLite
 			}
 			
 			// TickCount is in milliseconds, so the difference is the extraction time in ms.
-			int iSecond = Environment.TickCount;
+			int iStartTick = Environment.TickCount;
 			GZipDecompress(DataPath + "\\GT_Theft.gz", DataPath + "\\GT_Theft\\GT_Theft.db");
-			int iEndSecond = Environment.TickCount;
-			iEndSecond = iEndSecond - iSecond;
-			Console.WriteLine($"Extract DB spend in {iEndSecond} ms ... ");
+			int iElapsed = Environment.TickCount - iStartTick;
+			Console.WriteLine($"Extract DB spend in {iElapsed} ms ... ");
 		}
 
 		/// <summary>
@@ -245,11 +244,11 @@ namespace GT_SQLite
 				//strCompressFileName 輸出檔名稱
 				//filename 原始檔
 				//目的檔案所在的路徑
-				string StrDicectory = Path.GetDirectoryName(strCompressFileName);
+				string strDirectory = Path.GetDirectoryName(strCompressFileName);
 				//目的路徑如果不存在,則建立這個路徑。
-				if (Directory.Exists(StrDicectory) == false)
+				if (Directory.Exists(strDirectory) == false)
 				{
-					Directory.CreateDirectory(StrDicectory);
+					Directory.CreateDirectory(strDirectory);
 				}
 				byte[] data;
 				using (FileStream inFile = new FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.Read))
@@ -278,7 +277,7 @@ namespace GT_SQLite
 					Console.WriteLine("完成壓縮!!");
 				}
 				data = null;
-				StrDicectory = string.Empty;
+				strDirectory = string.Empty;
 			}
 			catch (Exception ex)
 			{
@@ -291,15 +290,15 @@ namespace GT_SQLite
 		{
 			int cnt = 0;
 			int count = 4096;
-			byte[] data = new byte[4096];
+			byte[] data = new byte[count];
 			string partialFileName = null;
 			try
 			{
 				/*判斷目檔案錄是否存在, 如果不存在的話則新建這個目錄*/
-				string 	StrDicectory = Path.GetDirectoryName(strDecompressFileName);
-				if (Directory.Exists(StrDicectory) == false)
+				string strDirectory = Path.GetDirectoryName(strDecompressFileName);
+				if (Directory.Exists(strDirectory) == false)
 				{
-					Directory.CreateDirectory(StrDicectory);
+					Directory.CreateDirectory(strDirectory);
 				}
 				using (FileStream inFile = new FileStream(strCompressFileName, FileMode.Open, FileAccess.Read, FileShare.Read))
 				{
@@ -325,7 +324,7 @@ namespace GT_SQLite
 						}
 					}
 				}
-				StrDicectory = string.Empty;
+				strDirectory = string.Empty;
 				Console.WriteLine("完成解壓縮!!");
 			}
 			catch (Exception ex)
@@ -348,11 +347,11 @@ namespace GT_SQLite
 			try
 			{
 				//目的檔案所在的路徑
-				string strDicectory = Path.GetDirectoryName(strCompressFileName);
+				string strDirectory = Path.GetDirectoryName(strCompressFileName);
 				//目的路徑如果不存在,則建立這個路徑。
-				if (Directory.Exists(strDicectory) == false)
+				if (Directory.Exists(strDirectory) == false)
 				{
-					Directory.CreateDirectory(strDicectory);
+					Directory.CreateDirectory(strDirectory);
 				}
 				byte[] data;
 				using (FileStream inFile = new FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.Read))
@@ -393,15 +392,15 @@ namespace GT_SQLite
 		{
 			int cnt = 0;
 			int count = 4096;
-			byte[] data = new byte[4096];
+			byte[] data = new byte[count];
 			string partialFileName = null;
 			try
 			{
 				/*判斷目檔案錄是否存在, 如果不存在的話則新建這個目錄*/
-				string strDicectory = Path.GetDirectoryName(strDecompressFileName);
-				if (Directory.Exists(strDicectory) == false)
+				string strDirectory = Path.GetDirectoryName(strDecompressFileName);
+				if (Directory.Exists(strDirectory) == false)
 				{
-					Directory.CreateDirectory(strDicectory);
+					Directory.CreateDirectory(strDirectory);
 				}
 				using (FileStream inFile = new FileStream(strCompressFileName, FileMode.Open, FileAccess.Read, FileShare.Read))
 				{
@@ -424,7 +423,7 @@ namespace GT_SQLite
 
 				}
 				Console.WriteLine("完成解壓縮!!");
-				strDicectory = string.Empty;
+				strDirectory = string.Empty;
 			}
 			catch (Exception ex)
 			{
