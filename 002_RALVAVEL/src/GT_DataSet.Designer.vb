@@ -668,7 +668,7 @@ Partial Public Class GT_DataSet
             Me.columnTypeID.AllowDBNull = false
             Me.columnTypeID.Unique = true
             Me.columnTypeID.MaxLength = 5
-            Me.columnTypeName.MaxLength = DbMaxTicketSlot
+            Me.columnTypeName.MaxLength = 20
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

@@ -221,7 +221,7 @@ Partial Public Class GT_DataSet
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnKey}, true))
             Me.columnKey.AllowDBNull = false
             Me.columnKey.Unique = true
-            Me.columnKey.MaxLength = GT_DataSet.DbMaxTicketSlot
+            Me.columnKey.MaxLength = 20
             Me.columnValue.MaxLength = 200
         End Sub
         

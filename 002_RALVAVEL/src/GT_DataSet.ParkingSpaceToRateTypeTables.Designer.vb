@@ -454,7 +454,7 @@ Partial Public Class GT_DataSet
                             s2.Position = 0
                             
                             Do While ((s1.Position <> s1.Length)  _
-                                        AndAlso (CType(s1.ReadByte,Global.System.Byte) = CType(s2.ReadByte,Global.System.Byte)))
+                                        AndAlso (s1.ReadByte = s2.ReadByte))
                                 
                                 
                             Loop

@@ -63,7 +63,7 @@ Partial Public Class GT_DataSet
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnRateTypeID}, true))
             Me.columnRateTypeID.AllowDBNull = false
             Me.columnRateTypeID.Unique = true
-            Me.columnRateTypeName.MaxLength = GT_DataSet.DbMaxTicketSlot
+            Me.columnRateTypeName.MaxLength = 20
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -344,7 +344,7 @@ Partial Public Class GT_DataSet
             Me.columnRegionID.AllowDBNull = false
             Me.columnRegionID.Unique = true
             Me.columnRegionID.MaxLength = 5
-            Me.columnRegionName.MaxLength = GT_DataSet.DbMaxTicketSlot
+            Me.columnRegionName.MaxLength = 20
             Me.columnRegionBar2Code.MaxLength = 5
         End Sub
         

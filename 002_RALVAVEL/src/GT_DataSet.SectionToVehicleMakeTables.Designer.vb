@@ -270,7 +270,7 @@ Partial Public Class GT_DataSet
             Me.columnColorID.AllowDBNull = false
             Me.columnColorID.Unique = true
             Me.columnColorID.MaxLength = 5
-            Me.columnColorName.MaxLength = GT_DataSet.DbMaxTicketSlot
+            Me.columnColorName.MaxLength = 20
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -503,7 +503,7 @@ Partial Public Class GT_DataSet
             Me.columnMakeID.AllowDBNull = false
             Me.columnMakeID.Unique = true
             Me.columnMakeID.MaxLength = 5
-            Me.columnMakeName.MaxLength = GT_DataSet.DbMaxTicketSlot
+            Me.columnMakeName.MaxLength = 20
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _

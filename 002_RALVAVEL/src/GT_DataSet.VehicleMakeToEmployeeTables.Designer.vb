@@ -508,8 +508,8 @@ Partial Public Class GT_DataSet
             Me.columnEmpID.AllowDBNull = false
             Me.columnEmpID.Unique = true
             Me.columnEmpID.MaxLength = 8
-            Me.columnEmpName.MaxLength = GT_DataSet.DbMaxTicketSlot
-            Me.columnEmpPassword.MaxLength = GT_DataSet.DbMaxTicketSlot
+            Me.columnEmpName.MaxLength = 20
+            Me.columnEmpPassword.MaxLength = 20
             Me.columnEmpOperator.MaxLength = 100
             Me.columnEmpIP.MaxLength = 100
         End Sub

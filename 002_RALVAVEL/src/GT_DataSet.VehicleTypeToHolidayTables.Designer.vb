@@ -428,7 +428,7 @@ Partial Public Class GT_DataSet
             Me.columnHolidayID.AllowDBNull = false
             Me.columnHolidayID.Unique = true
             Me.columnHolidayDate.MaxLength = 8
-            Me.columnHolidayName.MaxLength = GT_DataSet.DbMaxTicketSlot
+            Me.columnHolidayName.MaxLength = 20
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
