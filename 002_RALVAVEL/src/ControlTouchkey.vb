@@ -19,7 +19,7 @@ Public Class ControlTouchkey
         ' 將本物件添加到與目前控制項
         HomePanel.Controls.Add(Me)
         Me.Dock = DockStyle.Fill
-        Me.Layout()
+        Me.ArrangeKeys()
 
     End Sub
 
@@ -106,7 +106,7 @@ Public Class ControlTouchkey
     End Sub
 
     ' 鍵盤佈局
-    Public Sub Layout()
+    Public Sub ArrangeKeys()
         ' 取排列字串
         Const KeyLayout As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ<<12345-清67890-清"
         ' 取尺寸

@@ -108,13 +108,12 @@ Public Class Device
     Public Shared Sub GetBatteryInfo()
         Dim PowerInfo As New SYSTEM_POWER_STATUS_EX2
         ' Len gives the byte size of the structure, which tells the call how much of it to fill.
-        Dim s As String = GetSystemPowerStatusEx2(PowerInfo, Len(PowerInfo), False)
+        GetSystemPowerStatusEx2(PowerInfo, Len(PowerInfo), False)
     End Sub
 
     Public Shared Function GetAppPath() As String
         ' Drops the file name from the running assembly's location, leaving its folder.
-        Dim app As String = System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
-        GetAppPath = app
+        Return System.IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
     End Function
 
     Public Shared Function ErrorLog(ByVal error_msg As String, Optional ByVal e As Exception = Nothing)
@@ -125,7 +124,7 @@ Public Class Device
         Dim sErrPath As String = "\SDMMC\Error\" & Now.ToString("yyyyMMddHHmm") & ".txt"
         Dim sw = System.IO.File.AppendText(sErrPath)
         Try
-            sw.WriteLine("發行日:2022/04/28_台東版")
+            sw.WriteLine(GT_main.GTApplicationReleaseDate)
             sw.WriteLine(error_msg)
             If e IsNot Nothing Then
                 sw.WriteLine(e.Message)

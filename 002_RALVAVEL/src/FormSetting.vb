@@ -170,8 +170,7 @@ Public Class FormSetting
     End Sub
 
     Private Sub ButtonMonthly_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMonthly.Click
-        Dim TipString = GT.MonthlyPlateList()
-        MsgBox(TipString)
+        MsgBox(GT.MonthlyPlateList())
     End Sub
 
     Private Sub ButtonSetPrinterMAC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSetPrinterMAC.Click
@@ -199,12 +198,12 @@ Public Class FormSetting
         Throw New Exception("Test Crash")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWifiOn.Click
+    Private Sub ButtonWifiOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWifiOn.Click
         Device.WLANPowerEnable(True)
         DisplayWifiStatus()
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWifiOff.Click
+    Private Sub ButtonWifiOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonWifiOff.Click
         Device.WLANPowerEnable(False)
         DisplayWifiStatus()
     End Sub
@@ -253,7 +252,6 @@ Public Class FormSetting
         Dim AllNetworkInterface() As OpenNETCF.Net.NetworkInformation.NetworkInterface
         AllNetworkInterface = NetworkInterface.GetAllNetworkInterfaces()
 
-        Dim FirstNetworkInterface As NetworkInterface = Nothing
         Dim ActiveInterface_NameIP As String = "" 'NET卡名稱及IP
         For Each MyNetworkInterface As NetworkInterface In AllNetworkInterface
             If MyNetworkInterface.OperationalStatus = OperationalStatus.Up Then
@@ -307,13 +305,9 @@ Public Class FormSetting
         ' this check is only a precondition.
         If System.IO.File.Exists(GT.DataPath & "\TicketData\" & TicketDataFileName) = True Or System.IO.File.Exists(GT.DataPath & "\TicketData\" & SpecialTicketDataFileName) = True Then
             If GT.FtpUploadTicketFile() = True Then
-                Dim tmpTimeSpan As New TimeSpan
-
                 ' TickCount is in milliseconds, so TotalSeconds reports the upload time including
                 ' FTP.
-                tmpTimeSpan = TimeSpan.FromMilliseconds(Environment.TickCount - TickStart) '執行時間
-
-                MsgBox("今日開單檔FTP上傳成功，上傳時間" & tmpTimeSpan.TotalSeconds & "秒", MsgBoxStyle.OkOnly)
+                MsgBox("今日開單檔FTP上傳成功，上傳時間" & TimeSpan.FromMilliseconds(Environment.TickCount - TickStart).TotalSeconds & "秒", MsgBoxStyle.OkOnly)
             Else
                 MsgBox("今日開單檔FTP上傳錯誤", MsgBoxStyle.OkOnly)
             End If
@@ -327,10 +321,10 @@ Public Class FormSetting
 
 
     '************************************************************************************
-    '* 名    稱：Private Sub ButtonPhotoUpload_Click_1
+    '* 名    稱：Private Sub ButtonPhotoUpload_Click
     '* 功能概要：上傳今日照相資料檔
     '************************************************************************************
-    Private Sub ButtonPhotoUpload_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPhotoUpload.Click
+    Private Sub ButtonPhotoUpload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonPhotoUpload.Click
         Me.Enabled = False
 
         Dim TipString As String = ""
@@ -371,10 +365,7 @@ Public Class FormSetting
         Else
             ' The progress bar is updated through this callback while the upload runs.
             If GT.FtpUploadPictureFile(AddressOf UpdateProgressBar) = True Then
-                Dim tmpTimeSpan As New TimeSpan
-                tmpTimeSpan = TimeSpan.FromMilliseconds(Environment.TickCount - TickStart) '執行時間
-
-                MsgBox("今日開單照相檔FTP上傳成功，上傳時間" & tmpTimeSpan.TotalSeconds & "秒", MsgBoxStyle.OkOnly)
+                MsgBox("今日開單照相檔FTP上傳成功，上傳時間" & TimeSpan.FromMilliseconds(Environment.TickCount - TickStart).TotalSeconds & "秒", MsgBoxStyle.OkOnly)
             Else
                 MsgBox("今日開單照相檔FTP上傳錯誤", MsgBoxStyle.OkOnly)
             End If

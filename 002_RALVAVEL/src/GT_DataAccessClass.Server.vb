@@ -138,7 +138,7 @@ Partial Public Class GT_DataAccessClass
         Return DownloadTable("GT_ParkingSpace")
     End Function
 
-    Public Function DownloadHoliDay() As Boolean
+    Public Function DownloadHoliday() As Boolean
         Return DownloadTable("GT_Holiday")
     End Function
 

@@ -29,13 +29,13 @@ Public Class GT_main
                                                     Application.Exit()
                                                 End Sub
         Device.BT_PowerEnable(True)
-        Device.DisableGestures(Nothing, 256UL, 1UI)
+        Device.DisableGestures(Nothing, Device.TGF_GID_PAN, Device.TGF_SCOPE_PROCESS)
 
         Try
             BarcodeScanner = New Scanner(Me)
         Catch ex As Exception
             If MessageBox.Show("無法啟動條碼模組, 是否重置重置PDA?", "錯誤", MessageBoxButtons.YesNo, MessageBoxIcon.Hand, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
-                Device.SetSystemPowerState(Nothing, &H800000, 0)
+                Device.SetSystemPowerState(Nothing, Device.POWER_STATE_RESET, 0)
             Else
                 Device.USI_Unregister()
                 Application.Exit()
@@ -67,7 +67,7 @@ Public Class GT_main
             GT.VerifyDB()
 
             KeyPreview = True
-            AddHandler Me.KeyDown, AddressOf PanelTicketClass_KeyDown
+            AddHandler Me.KeyDown, AddressOf GT_main_KeyDown
             AddHandler WebserviceThreadTimer.Tick, AddressOf WebserviceProcess
 
             WebserviceThreadTimer.Interval = 1 * 60 * 1000 '每隔一分鐘判斷下傳
@@ -155,20 +155,20 @@ Public Class GT_main
     ''' BankPaymentCsvURL is loaded as bank payment data; all others are loaded as disability data.
     ''' </summary>
     Private Function RunDisabilityDataFile() As Boolean
-        Dim e As System.IO.StreamReader
+        Dim csv_reader As System.IO.StreamReader
         Dim target_folder As System.IO.DirectoryInfo
         Dim target_file As System.IO.FileInfo
-        Dim sql_txt_files() As System.IO.FileInfo
+        Dim csv_files() As System.IO.FileInfo
         Dim updated As Boolean = False
         'Add Here for DB Structure upgrade
         target_folder = New System.IO.DirectoryInfo(GT.DataPath & "\Patch\")
 
         If target_folder.Exists() Then
             Try
-                sql_txt_files = target_folder.GetFiles("*.csv")
-                For Each target_file In sql_txt_files
+                csv_files = target_folder.GetFiles("*.csv")
+                For Each target_file In csv_files
                     ' The CSV files are read as BIG5, unlike the .txt patches.
-                    e = New System.IO.StreamReader(target_file.FullName, System.Text.Encoding.GetEncoding("BIG5"))
+                    csv_reader = New System.IO.StreamReader(target_file.FullName, System.Text.Encoding.GetEncoding("BIG5"))
                     updated = True
                     Dim t As Integer = Environment.TickCount
                     ' 台銀和其他分開計算
@@ -180,11 +180,11 @@ Public Class GT_main
                     Next
 
                     If target_file.Name = bank_file_name Then
-                        GT.RunBankPaymentCSV(e)
+                        GT.RunBankPaymentCSV(csv_reader)
                     Else
-                        GT.RunDisabilityCSV(e)
+                        GT.RunDisabilityCSV(csv_reader)
                     End If
-                    e.Close()
+                    csv_reader.Close()
                     ' Shows the elapsed time in seconds; a TickCount difference of 2500 ms prints
                     ' 2.5.
                     MsgBox(target_file.FullName & "資料更改!" & ((Environment.TickCount - t) / 1000).ToString)
@@ -193,7 +193,7 @@ Public Class GT_main
                     System.IO.File.Delete(target_file.FullName)
                 Next
             Catch ex As Exception
-                If e IsNot Nothing Then e.Close()
+                If csv_reader IsNot Nothing Then csv_reader.Close()
                 MsgBox("錯誤:" & ex.Message)
             End Try
         End If
@@ -265,16 +265,13 @@ Public Class GT_main
     End Sub
 
     Private Sub MainMenuItemExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MainMenuItemExit.Click
-        Dim ret As Integer
-
         ' Exit waits for PostStartInit. An UpdateDB error is only written to the console, so the
         ' app still closes.
         If Not GT.IsInitialized Then
             MsgBox("資料仍在讀取中，請稍待片刻")
             Return
         End If
-        ret = MsgBox("確定離開?", MsgBoxStyle.YesNo)
-        If ret = MsgBoxResult.Yes Then
+        If MsgBox("確定離開?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Try
                 GT.UpdateDB()
             Catch ex As Exception
@@ -313,9 +310,9 @@ Public Class GT_main
 
         'FormLogin為一獨立視窗，登入的結果保存在GT instance中
         'ShowDialog的結果保存在form_login_result實為相同情事，無需使用
-        Dim dig As New FormLogin(GT)
-        Dim form_login_result As DialogResult = dig.ShowDialog()
-        dig.Dispose()
+        Dim login_dialog As New FormLogin(GT)
+        Dim form_login_result As DialogResult = login_dialog.ShowDialog()
+        login_dialog.Dispose()
 
         If form_login_result = DialogResult.OK Then
             If GT.LoginStatus Then
@@ -342,10 +339,10 @@ Public Class GT_main
             Return
         End If
 
-        Dim dig As FormSetting = New FormSetting(GT, BarcodeScanner)
+        Dim setting_dialog As FormSetting = New FormSetting(GT, BarcodeScanner)
 
-        dig.ShowDialog()
-        dig.Dispose()
+        setting_dialog.ShowDialog()
+        setting_dialog.Dispose()
     End Sub
 
     ''' <summary>
@@ -356,10 +353,10 @@ Public Class GT_main
     Public Sub MainMenuItemUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MainMenuItemUpdate.Click
 
         Dim ret As Boolean
-        Dim del_res As String
+        Dim cancel_car_count As String
         Dim run_time As Integer
-        Dim new_employee_stream As System.IO.StreamReader
-        Dim mon As System.Text.StringBuilder
+        Dim patch_stream As System.IO.StreamReader
+        Dim message As System.Text.StringBuilder
 
         If Not GT.IsInitialized Then
             MsgBox("資料仍在讀取中，請稍待片刻")
@@ -427,7 +424,7 @@ Public Class GT_main
 
         '假日資料
         hint_display.Text = "下載假日資料"
-        ret = GT.DownloadHoliDay()
+        ret = GT.DownloadHoliday()
         If Not ret Then
             MsgBox("假日資料更新發生錯誤")
             Me.Enabled = True
@@ -580,7 +577,7 @@ Public Class GT_main
         hint_display.Text = "下載工號鎖定續單功能資料"
         ret = GT.DownloadStampTicketLock()
         If Not ret Then
-            MsgBox(String.Format("工號鎖定續單功能資料更新發生錯誤"))
+            MsgBox("工號鎖定續單功能資料更新發生錯誤")
             Me.Enabled = True
             Return
         End If
@@ -628,16 +625,16 @@ Public Class GT_main
         hint_display.Text = "下載資料更新檔"
         ' A Nothing stream means there is no server patch to run. A returned patch runs
         ' immediately, unlike Patch folder files, which run at startup.
-        new_employee_stream = GT.DownloadPatch()
-        If new_employee_stream IsNot Nothing Then
+        patch_stream = GT.DownloadPatch()
+        If patch_stream IsNot Nothing Then
             Try
-                GT.RunSQL(new_employee_stream)
+                GT.RunSQL(patch_stream)
             Catch ex As Exception
                 MsgBox("資料更新檔更新發生錯誤:" & ex.Message)
                 Me.Enabled = True
                 Return
             Finally
-                new_employee_stream.Close()
+                patch_stream.Close()
             End Try
         End If
 
@@ -646,13 +643,12 @@ Public Class GT_main
 
         ' The count is read after all downloads have finished, so it reflects the newly loaded
         ' cancelled-car data.
-        del_res = GT.CalculateCancelCarMainTable()
+        cancel_car_count = GT.CalculateCancelCarMainTable()
         GT.ClearTemporaryInternetFiles()
         If ret Then
-            mon = New System.Text.StringBuilder()
-            mon = New System.Text.StringBuilder()
-            mon.AppendFormat(String.Format("註銷車主檔更新筆數:{1} ", Environment.NewLine, del_res))
-            MsgBox(mon.ToString())
+            message = New System.Text.StringBuilder()
+            message.AppendFormat(String.Format("註銷車主檔更新筆數:{1} ", Environment.NewLine, cancel_car_count))
+            MsgBox(message.ToString())
 
             ' The run time is the TickCount difference shown in seconds, for example 12345 ms
             ' shows 12.345.
@@ -692,8 +688,8 @@ Public Class GT_main
         GT.SyncDatetime()
         GT.ClearTemporaryInternetFiles()
 
-        Dim del_res As String
-        Dim udp_res As String
+        Dim theft_car_count As String
+        Dim theft_car_update_count As String
 
         hint_display.Text = "下載失竊車主檔資料"
         If global_result Then
@@ -719,20 +715,19 @@ Public Class GT_main
         hint_display.Dispose()
 
         ' The counts are taken after both files have downloaded.
-        del_res = GT.CalculateTheftCarMainTable()
-        udp_res = GT.CalculateTheftCarUpdateTable()
+        theft_car_count = GT.CalculateTheftCarMainTable()
+        theft_car_update_count = GT.CalculateTheftCarUpdateTable()
 
         GT.ClearTemporaryInternetFiles()
 
         If global_result Then
-            Dim mon As System.Text.StringBuilder
+            Dim message As System.Text.StringBuilder
             MsgBox("資料更新完成，執行時間" & TimeSpan.FromMilliseconds(Environment.TickCount - run_time).TotalSeconds & "秒，請重新開啟程式")
-            mon = New System.Text.StringBuilder()
-            mon = New System.Text.StringBuilder()
-            mon.AppendFormat(String.Format("失竊車主檔更新筆數:{1} ", Environment.NewLine, del_res))
-            mon.AppendFormat(String.Format("{0}失竊車更新檔更新筆數:{1} ", Environment.NewLine, udp_res))
+            message = New System.Text.StringBuilder()
+            message.AppendFormat(String.Format("失竊車主檔更新筆數:{1} ", Environment.NewLine, theft_car_count))
+            message.AppendFormat(String.Format("{0}失竊車更新檔更新筆數:{1} ", Environment.NewLine, theft_car_update_count))
 
-            MsgBox(mon.ToString())
+            MsgBox(message.ToString())
             Device.USI_Unregister()
             Application.Exit()
         Else
@@ -750,7 +745,7 @@ Public Class GT_main
             Return
         End If
         Dim ret As Boolean
-        Dim del_res As String
+        Dim luye_ticket_count As String
         Dim hint_display As New TextBox
         Dim run_time As Integer
         hint_display.Location = New System.Drawing.Point(0, Me.Height / 2)
@@ -766,7 +761,7 @@ Public Class GT_main
         hint_display.Text = "下載鹿野高台停車單資料"
         ret = GT.DownloadLuye_Ticket(False)
         If Not ret Then
-            MsgBox(String.Format("鹿野高台停車單資料更新發生錯誤"))
+            MsgBox("鹿野高台停車單資料更新發生錯誤")
             Me.Enabled = True
             Return
         End If
@@ -774,15 +769,14 @@ Public Class GT_main
         Me.Controls.Remove(hint_display)
         hint_display.Dispose()
 
-        del_res = GT.CalculateTable(GT.CE_Connection, "GT_Luye_Ticket")
+        luye_ticket_count = GT.CalculateTable(GT.CE_Connection, "GT_Luye_Ticket")
         GT.ClearTemporaryInternetFiles()
         If ret Then
-            Dim mon As System.Text.StringBuilder
+            Dim message As System.Text.StringBuilder
             MsgBox("資料更新完成，執行時間" & TimeSpan.FromMilliseconds(Environment.TickCount - run_time).TotalSeconds & "秒，請重新開啟程式")
-            mon = New System.Text.StringBuilder()
-            mon = New System.Text.StringBuilder()
-            mon.AppendFormat(String.Format("鹿野高台停車單更新筆數: {1} ", Environment.NewLine, del_res))
-            MsgBox(mon.ToString())
+            message = New System.Text.StringBuilder()
+            message.AppendFormat(String.Format("鹿野高台停車單更新筆數: {1} ", Environment.NewLine, luye_ticket_count))
+            MsgBox(message.ToString())
             Device.USI_Unregister()
             Application.Exit()
         Else
@@ -898,9 +892,7 @@ Public Class GT_main
                     Case 0, 1, 2
 
                         If GT.Check_Luye_Section_DataTable(cur.SectionID) > 0 Then
-                            Dim lyc As String = ""
-                            lyc = GT.Get_Luye_Section_Car_Type_DataTable(cur.SectionID)
-                            If lyc = "M" Then
+                            If GT.Get_Luye_Section_Car_Type_DataTable(cur.SectionID) = "M" Then
                                 moto_all_new_ticket_counter += new_ticket_flag
                                 moto_all_renew_ticket_counter += renew_ticket_flag
                                 moto_all_counter += (new_ticket_flag + renew_ticket_flag)
@@ -943,9 +935,7 @@ Public Class GT_main
                 Select Case cur.RateType
                     Case 0, 1, 2
                         If GT.Check_Luye_Section_DataTable(cur.SectionID) > 0 Then
-                            Dim lyc As String = ""
-                            lyc = GT.Get_Luye_Section_Car_Type_DataTable(cur.SectionID)
-                            If lyc = "M" Then
+                            If GT.Get_Luye_Section_Car_Type_DataTable(cur.SectionID) = "M" Then
                                 moto_all_renew_ticket_counter += (new_ticket_flag + renew_ticket_flag)
                                 moto_all_counter += (new_ticket_flag + renew_ticket_flag)
                             Else
@@ -1005,7 +995,7 @@ Public Class GT_main
     ''' KeyPreview sends every key to the form first. Keys are forwarded only once the ticket panel
     ''' exists, so they are ignored before the first login.
     ''' </summary>
-    Private Sub PanelTicketClass_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub GT_main_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If PanelTicket IsNot Nothing Then
             PanelTicket.HardwareKeyboardHandler(e.KeyCode, e)
         End If

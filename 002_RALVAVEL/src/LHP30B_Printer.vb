@@ -65,8 +65,7 @@ Public Class LHP30B_Printer
 
         ResetSocket()
         Try
-            Dim Data() As Byte = {}
-            Data = System.Text.Encoding.Default.GetBytes(String.Join(vbCrLf, Result) & vbCrLf)
+            Dim Data() As Byte = System.Text.Encoding.Default.GetBytes(String.Join(vbCrLf, Result) & vbCrLf)
 
             Device.uniTcpSend(BlueToothSocket, Data, CUInt(Data.Length))
         Catch ex As Exception

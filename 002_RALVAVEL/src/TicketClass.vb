@@ -17,7 +17,7 @@ Partial Public Class PanelTicketClass
     Private TCarDs As DataSet
     Private TUCarDa As SqlCeDataAdapter
     Private TUCarDs As DataSet
-    Dim ClickAccount As Integer
+    Dim MotorButtonClicks As Integer
 
     Friend WithEvents ButtonReplaceTicketTab As System.Windows.Forms.Button
     Friend WithEvents Button3 As System.Windows.Forms.Button
@@ -118,7 +118,6 @@ Partial Public Class PanelTicketClass
         Dim TempTable As System.Data.DataTable
         Dim CheckCancelCarDBExistMsg As String
         Dim CheckCancelCarExistMsg As String = ""
-        CheckCancelCarDBExistMsg = ""
 
         CheckCancelCarDBExistMsg = CheckCancelCarDBExist()
         If CheckCancelCarDBExistMsg <> "" Then
@@ -187,9 +186,9 @@ Partial Public Class PanelTicketClass
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
-        ClickAccount += 1
+        MotorButtonClicks += 1
 
-        If ClickAccount Mod 2 <> 0 Then
+        If MotorButtonClicks Mod 2 <> 0 Then
             MotorClick = True
             MotorClick_Luye = False
             TextBoxParkSpace.Text = "0000"

@@ -2,7 +2,7 @@ Imports System.Data.SqlServerCe
 Imports System.Reflection
 
 ''' <summary>
-''' The server side (jobs 6, 7, 8, 9 and the delete and ET parts of 4), from the settings dialog
+''' The server side, with the settings dialog's delete and ET parts, from the settings dialog
 ''' against the stand-in servers that stubs/servers.sh started: the PDAService web service and FTP.
 ''' </summary>
 Public Class ServerTests
@@ -97,7 +97,7 @@ Public Class ServerTests
                        Using Answers As Dialogs = InSettings(Main, Sub(f) f.ButtonDataUpdate.PerformClick(), MsgBoxResult.Yes)
                            Assert.Equal({"是否執行資料更新？" & Environment.NewLine & "(否=不更新)", "假日資料更新發生錯誤"}, Answers.Texts.Skip(1))
                        End Using
-                       Assert.False(Main.GT.DownloadHoliDay())
+                       Assert.False(Main.GT.DownloadHoliday())
                    Finally
                        Exec(ServerDb, "ALTER TABLE GT_Holiday_Refused RENAME TO GT_Holiday")
                    End Try
