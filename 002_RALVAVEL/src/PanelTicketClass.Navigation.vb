@@ -75,7 +75,6 @@ Partial Public Class PanelTicketClass
         Conn2 = New SqlServerCe.SqlCeConnection("Data Source=\SDMMC\CancelCarUpdate.sdf;password=YOUR_DB_PASSWORD")
 
         Dim mesg As String
-        mesg = ""
         mesg = CheckCancelCarDBExist()
         If mesg <> "" Then
             MsgBox(mesg)
@@ -142,7 +141,7 @@ Partial Public Class PanelTicketClass
 
 
 #Region " Controls Event"
-    Private Sub TextBoxVehiclePlate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxCarPlate.TextChanged
+    Private Sub TextBoxCarPlate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxCarPlate.TextChanged
         ' Only capitals, digits and "-" are kept; lowercase letters are dropped, not converted.
         Dim allowedChars As String = "ABCDEFGHIJKLMNOPQRSTUVWXYZ0123456789-"
         For Each c As Char In TextBoxCarPlate.Text.ToCharArray
@@ -170,16 +169,16 @@ Partial Public Class PanelTicketClass
         ' 1 lookup throws.
         Dim RegionID As String = selectedValue.Split("|")(0)
         Dim SectionID As String = ComboBoxParkSections.SelectedValue.ToString.Split("|")(1)
-        Dim CardNo As String
-        CardNo = TextBoxParkSpace.Text
-        CardNo = GT.GetFullParkingSpaceID(RegionID, SectionID, CardNo)
+        Dim SpaceNo As String
+        SpaceNo = TextBoxParkSpace.Text
+        SpaceNo = GT.GetFullParkingSpaceID(RegionID, SectionID, SpaceNo)
         ' An empty result means the typed number is not a space in this section; the typed text
         ' stays and the status turns red. A valid space clears the status.
-        If CardNo = "" Then
+        If SpaceNo = "" Then
             LabelSpaceStatus.Text = "無效格"
             LabelSpaceStatus.ForeColor = Color.Red
         Else
-            TextBoxParkSpace.Text = CardNo
+            TextBoxParkSpace.Text = SpaceNo
             LabelSpaceStatus.Text = ""
         End If
     End Sub
@@ -195,20 +194,20 @@ Partial Public Class PanelTicketClass
         Dim selectedValue As String = ComboBoxParkSections.SelectedValue.ToString
         Dim selectRegion As String = selectedValue.Split("|")(0)
         Dim selectSection As String = ComboBoxParkSections.SelectedValue.ToString.Split("|")(1)
-        Dim NewCardNo As String = GT.GetPrevParkingSpace(selectRegion, selectSection, TextBoxParkSpace.Text)
+        Dim NewSpaceNo As String = GT.GetPrevParkingSpace(selectRegion, selectSection, TextBoxParkSpace.Text)
 
         If MotorClick = False Then
 
             ' In car mode a "0000" result is never shown; one more step is taken from it, and only
             ' one.
-            If NewCardNo = "0000" Then
-                NewCardNo = GT.GetPrevParkingSpace(selectRegion, selectSection, NewCardNo)
+            If NewSpaceNo = "0000" Then
+                NewSpaceNo = GT.GetPrevParkingSpace(selectRegion, selectSection, NewSpaceNo)
             End If
         End If
 
 
-        TextBoxParkSpace.Text = NewCardNo
-        Dim Ticket As GT_DataSet.GT_TicketRow = GT.GetTicketByParkingSpace(selectRegion, selectSection, NewCardNo)
+        TextBoxParkSpace.Text = NewSpaceNo
+        Dim Ticket As GT_DataSet.GT_TicketRow = GT.GetTicketByParkingSpace(selectRegion, selectSection, NewSpaceNo)
         If Not Ticket Is Nothing Then
             Dim NextSlot As Integer = GT.FindNextTicketSlot(Ticket)
             TextBoxCarPlate.Text = Ticket.CarPlateNo
@@ -247,17 +246,17 @@ Partial Public Class PanelTicketClass
         Dim selectedValue As String = ComboBoxParkSections.SelectedValue.ToString
         Dim selectRegion As String = selectedValue.Split("|")(0)
         Dim selectSection As String = ComboBoxParkSections.SelectedValue.ToString.Split("|")(1)
-        Dim NewCardNo As String = GT.GetNextParkingSpace(selectRegion, selectSection, TextBoxParkSpace.Text)
+        Dim NewSpaceNo As String = GT.GetNextParkingSpace(selectRegion, selectSection, TextBoxParkSpace.Text)
         If MotorClick = False Then
             ' In car mode a "0000" result is never shown; one more step is taken from it, and only
             ' one.
-            If NewCardNo = "0000" Then
-                NewCardNo = GT.GetNextParkingSpace(selectRegion, selectSection, NewCardNo)
+            If NewSpaceNo = "0000" Then
+                NewSpaceNo = GT.GetNextParkingSpace(selectRegion, selectSection, NewSpaceNo)
             End If
         End If
 
-        TextBoxParkSpace.Text = NewCardNo
-        Dim Ticket As GT_DataSet.GT_TicketRow = GT.GetTicketByParkingSpace(selectRegion, selectSection, NewCardNo)
+        TextBoxParkSpace.Text = NewSpaceNo
+        Dim Ticket As GT_DataSet.GT_TicketRow = GT.GetTicketByParkingSpace(selectRegion, selectSection, NewSpaceNo)
         If Not Ticket Is Nothing Then
             Dim NextSlot As Integer = GT.FindNextTicketSlot(Ticket)
             TextBoxCarPlate.Text = Ticket.CarPlateNo
@@ -377,20 +376,20 @@ Partial Public Class PanelTicketClass
     Private Sub LoadParkRoadSections()
         Dim ParkRoadSections As String = GT.UserSections
         With TreeViewParkRoadSections
-            Dim RoadSectionArea As GT_DataSet.GT_RegionRow
-            Dim RoadSectionTimeSlot As GT_DataSet.GT_SectionRow
+            Dim RegionRow As GT_DataSet.GT_RegionRow
+            Dim SectionRow As GT_DataSet.GT_SectionRow
             Dim node, section As TreeNode, selected As Boolean
             .Nodes.Clear()
             .BeginUpdate()
             ' Regions are sorted by RegionID and each region's sections by SectionID. "-" is
             ' removed from IDs and names so the first "-" in a node's text separates the ID from
             ' the name.
-            For Each RoadSectionArea In GT.GetRegions().Select("", "RegionID")
-                node = .Nodes.Add(RoadSectionArea.RegionID.Replace("-", "") & "-" & RoadSectionArea.RegionName.Replace("-", ""))
-                For Each RoadSectionTimeSlot In GT.GetSections().Select("RegionID = '" & RoadSectionArea.RegionID & "'", "SectionID")
+            For Each RegionRow In GT.GetRegions().Select("", "RegionID")
+                node = .Nodes.Add(RegionRow.RegionID.Replace("-", "") & "-" & RegionRow.RegionName.Replace("-", ""))
+                For Each SectionRow In GT.GetSections().Select("RegionID = '" & RegionRow.RegionID & "'", "SectionID")
                     ' This is a substring test on GT.UserSections for "RegionID|SectionID".
-                    selected = ParkRoadSections.Contains(RoadSectionArea.RegionID & "|" & RoadSectionTimeSlot.SectionID)
-                    section = node.Nodes.Add(RoadSectionTimeSlot.SectionID.Replace("-", "") & "-" & RoadSectionTimeSlot.SectionName.Replace("-", ""))
+                    selected = ParkRoadSections.Contains(RegionRow.RegionID & "|" & SectionRow.SectionID)
+                    section = node.Nodes.Add(SectionRow.SectionID.Replace("-", "") & "-" & SectionRow.SectionName.Replace("-", ""))
                     section.Checked = selected
                     ' A region opens when any of its sections is checked.
                     If selected Then node.Expand()

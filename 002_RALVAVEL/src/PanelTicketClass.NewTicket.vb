@@ -5,18 +5,18 @@ Partial Public Class PanelTicketClass
     Inherits System.Windows.Forms.UserControl
 
     Private Sub ButtonNewTicket_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonNewTicket.Click
-        Dim KeyinPark As Boolean = False
+        Dim IsSpecialDisabilityPlate As Boolean = False
         ' Any non-empty result is shown, and issuing continues regardless.
-        Dim CarPlatePara As String = GT.CheckTaxBureau(TextBoxCarPlate.Text.Trim())
+        Dim CheckTaxBureauResult As String = GT.CheckTaxBureau(TextBoxCarPlate.Text.Trim())
 
-        If Not String.IsNullOrEmpty(CarPlatePara) Then MsgBox(CarPlatePara)
+        If Not String.IsNullOrEmpty(CheckTaxBureauResult) Then MsgBox(CheckTaxBureauResult)
 
         Dim CancelType As String = ""
         Dim CancelContent() As String
         Dim MsgString As String = ""
         Dim CancelCarInfo As String = ""
         ' These flags are reset on every press. A DisabilityUsedSlot of -1 means not yet queried,
-        ' so the lookup at 110 or 171 runs at most once per press.
+        ' so the GetTicketDisabilitySlot lookups below run at most once per press.
         Me.FreeCarYN = False
         Me.FreeCar_Journalist_YN = False
         Me.DisabilityUsedSlot = -1
@@ -44,8 +44,8 @@ Partial Public Class PanelTicketClass
 
         '縣府公務車及記者車
         Dim SectionIDString() As String
-        ' SelectedValue holds "PDAID|SectionID". Index 1 is the section and index 0 is the PDA ID
-        ' (see 97). A value without '|' throws here.
+        ' SelectedValue holds "RegionID|SectionID". Index 1 is the section and index 0 is the
+        ' region. A value without '|' throws here.
         SectionIDString = ComboBoxParkSections.SelectedValue.ToString.Split("|")
         SectionID = SectionIDString(1)
 
@@ -104,25 +104,25 @@ Partial Public Class PanelTicketClass
         End If
 
         Dim sectionStr() As String = ComboBoxParkSections.SelectedValue.ToString.Split("|")
-        Dim PDAID As String = sectionStr(0)
-        Dim SEctionID1 As String = sectionStr(1)
+        Dim RegionID As String = sectionStr(0)
+        Dim SectionID1 As String = sectionStr(1)
         Dim PARKSPACEID As String = TextBoxParkSpace.Text
-        blockid = GT.GetBlockID(PDAID, SEctionID1, TextBoxParkSpace.Text)
+        blockid = GT.GetBlockID(RegionID, SectionID1, TextBoxParkSpace.Text)
         CarPlate = TextBoxCarPlate.Text.Trim
         isDisability = GT.CheckDisabilityPlate(TextBoxCarPlate.Text)
         CancelDisablilityYN = ""
         DisabilityCancelEndDate = ""
         DisablilityEndDate = ""
         DisabilityType = ""
-        KeyinPark = False
+        IsSpecialDisabilityPlate = False
         ' A special disability plate with quota left on this space is handed to the
         ' disability-ticket flow and this press ends. Once the quota is used up, it falls through
         ' to a regular ticket.
-        KeyinPark = GT.CheckDisabilityCarPlateSpecial(CarPlate)
-        If KeyinPark Then
-            If Me.DisabilityUsedSlot < 0 Then Me.DisabilityUsedSlot = GT.GetTicketDisabilitySlot(SEctionID1, PARKSPACEID, TextBoxCarPlate.Text, "")
+        IsSpecialDisabilityPlate = GT.CheckDisabilityCarPlateSpecial(CarPlate)
+        If IsSpecialDisabilityPlate Then
+            If Me.DisabilityUsedSlot < 0 Then Me.DisabilityUsedSlot = GT.GetTicketDisabilitySlot(SectionID1, PARKSPACEID, TextBoxCarPlate.Text, "")
 
-            If Me.DisabilityUsedSlot >= GT.GetSectionDisabilitySlot(SEctionID1, PARKSPACEID) Then
+            If Me.DisabilityUsedSlot >= GT.GetSectionDisabilitySlot(SectionID1, PARKSPACEID) Then
                 MsgBox("此身障專用車牌此路段車格今天已優惠過，轉開一般新單！")
             Else
                 ButtonDisability_Click(sender, e)
@@ -132,13 +132,12 @@ Partial Public Class PanelTicketClass
             End If
         End If
         '鹿野高台路段
-        Dim BocCount As Integer = GT.Check_Luye_Section(SEctionID1)
+        Dim BocCount As Integer = GT.Check_Luye_Section(SectionID1)
         ' Luye section: resident vehicles of the section's type, and plates already ticketed
         ' there, get no ticket.
         If BocCount > 0 Then '是鹿野路段
-            Dim LureinfoStr As String = ""
             Dim LuyeVehicleType As String = ""
-            LuyeVehicleType = GT.Get_Luye_Section_Car_Type(SEctionID1)
+            LuyeVehicleType = GT.Get_Luye_Section_Car_Type(SectionID1)
             If GT.Check_Luye_CitizenOffer(CarPlate, LuyeVehicleType) > 0 Then  '台東縣民車輛，不開立停車單                    
                 MsgBox(String.Format("此車號為台東縣民車輛，鹿野高台路段不可開單！{0}車號：{1}{0}路段車種：{2}", _
                                      System.Environment.NewLine, CarPlate, IIf(LuyeVehicleType = "M", "機車", "汽車")))
@@ -151,7 +150,7 @@ Partial Public Class PanelTicketClass
             Dim BocCountHasLicense As Integer = 0
             ' The service answers "nonLicense|hasLicense". A reply with fewer than two fields, or
             ' with a non-numeric field, leaves both counts at 0, and issuing then goes ahead.
-            ReturnVal = GT.Check_Luye_Info_WS(SEctionID1, CarPlate, LuyeVehicleType)
+            ReturnVal = GT.Check_Luye_Info_WS(SectionID1, CarPlate, LuyeVehicleType)
             Dim arReturn() As String = ReturnVal.Split("|")
             Try
                 If arReturn.Count >= 2 Then
@@ -189,13 +188,12 @@ Partial Public Class PanelTicketClass
         ' The confirmation dialog appears only while the space still has disability quota. Yes and
         ' Cancel stop without a ticket, and No continues to a regular ticket. With the quota used
         ' up, no dialog is shown and a regular ticket follows.
-        If GT.GetDisabilityParkingSpace(SEctionID1, PARKSPACEID) = True Then
-            If Me.DisabilityUsedSlot < 0 Then Me.DisabilityUsedSlot = GT.GetTicketDisabilitySlot(SEctionID1, PARKSPACEID, TextBoxCarPlate.Text, "")
+        If GT.GetDisabilityParkingSpace(SectionID1, PARKSPACEID) = True Then
+            If Me.DisabilityUsedSlot < 0 Then Me.DisabilityUsedSlot = GT.GetTicketDisabilitySlot(SectionID1, PARKSPACEID, TextBoxCarPlate.Text, "")
 
             Dim DisabilityAnswer As Microsoft.VisualBasic.MsgBoxResult
-            If Me.DisabilityUsedSlot < GT.GetSectionDisabilitySlot(SEctionID1, PARKSPACEID) Then
+            If Me.DisabilityUsedSlot < GT.GetSectionDisabilitySlot(SectionID1, PARKSPACEID) Then
                 Dim DisabilityMgs As New System.Text.StringBuilder
-                DisabilityMgs = New System.Text.StringBuilder
                 DisabilityMgs.AppendFormat("此車格為身障專用車格，請確認是否為身障車及身障證是否有效。" & System.Environment.NewLine)
                 DisabilityMgs.AppendFormat("[是]=身障車且身障證有效(不開立一般停車單)" & System.Environment.NewLine)
                 DisabilityMgs.AppendFormat("[否]=身障車但身障證有問題(開立一般停車單)" & System.Environment.NewLine)
@@ -224,12 +222,10 @@ Partial Public Class PanelTicketClass
         If MotorClick = True Then
 
             Dim Now_Date As String = Date.Now.Date.ToString("yyyyMMdd")
-            ' Index 0 is the PDA ID part of the combo value, not SEctionID1.
-            Dim MotorSectionID As String = ComboBoxParkSections.SelectedValue.ToString.Split("|")(0)
+            ' Index 0 is the region part of the combo value, not SectionID1.
+            Dim MotorRegionID As String = ComboBoxParkSections.SelectedValue.ToString.Split("|")(0)
             Dim MotorCarPlate As String = TextBoxCarPlate.Text
-            Dim bCheckMotorCharge As Boolean = False
-            bCheckMotorCharge = GT.CheckMotorCharge(Now_Date, MotorSectionID, MotorCarPlate)
-            If bCheckMotorCharge Then
+            If GT.CheckMotorCharge(Now_Date, MotorRegionID, MotorCarPlate) Then
                 MsgBox("同一機車收費區域，當日收費1次。")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
@@ -263,7 +259,7 @@ Partial Public Class PanelTicketClass
         End If
 
         ' A monthly-pass plate exits here, before the space and rate checks.
-        ismonth = GT.CheckMonthlyPlate(TextBoxCarPlate.Text, SEctionID1)
+        ismonth = GT.CheckMonthlyPlate(TextBoxCarPlate.Text, SectionID1)
         If ismonth = True Then '防呆罰單有開出月租車就跳開
             MsgBox(TextBoxCarPlate.Text & ", 此車號為月租車，不需開單!!")
             ButtonNewTicket.Enabled = True
@@ -280,7 +276,7 @@ Partial Public Class PanelTicketClass
             Exit Sub
         End If
 
-        rulerow = GT.GetRateRules(Now, blockid, False, False, 0, SEctionID1, PARKSPACEID)
+        rulerow = GT.GetRateRules(Now, blockid, False, False, 0, SectionID1, PARKSPACEID)
 
         ' No rate row means the space is not charging right now.
         If rulerow.Count = 0 Then
@@ -293,12 +289,12 @@ Partial Public Class PanelTicketClass
         ' For example, with EndTime 1020 (17:00), now 16:50 (1010) and StopNewTicketTime 15: 1020
         ' - 1010 = 10, which is under 15, so issuing is blocked unless a next rate period starting
         ' at minute 1021 exists.
-        If GT.Check_Luye_Section(SEctionID1) <= 0 Then
+        If GT.Check_Luye_Section(SectionID1) <= 0 Then
             '2014/05/13鹿野不判斷結束時間
             If rulerow(0).EndTime - Math.Floor(Now.TimeOfDay.TotalMinutes) < StopNewTicketTime Then
                 'EndTime - 現在時間 < StopNewTicketTime分，禁止開單                
                 Dim rulerow_Next() As GT_DataSet.GT_RateRow '下一時段罰單
-                rulerow_Next = GT.GetRateRules(Now.ToString("yyyyMMdd"), rulerow(0).EndTime + 1, blockid, False, False, 0, SEctionID1, PARKSPACEID, False, 0, False, 0)
+                rulerow_Next = GT.GetRateRules(Now.ToString("yyyyMMdd"), rulerow(0).EndTime + 1, blockid, False, False, 0, SectionID1, PARKSPACEID, False, 0, False, 0)
                 If rulerow_Next.Count = 0 Then
                     '溝仔口第一段程式有點反向，因此不能用鹿野的方式
                     MsgBox(String.Format("該車格已於結束時間{0}分鐘內，禁止開單!", StopNewTicketTime))
@@ -309,10 +305,10 @@ Partial Public Class PanelTicketClass
             End If
         End If
         '鹿野第一時段                     60        60       EndTime                 - 現在時間            < 條件
-        If GT.Check_Luye_Section(SEctionID1) > 0 Then
+        If GT.Check_Luye_Section(SectionID1) > 0 Then
             '鹿野結束前一分鐘不開單
             If rulerow(0).EndTime - Math.Floor(Now.TimeOfDay.TotalMinutes) < 1 Then
-                MsgBox(String.Format("該車格現在為非收費時段，不可開單！"))
+                MsgBox("該車格現在為非收費時段，不可開單！")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
@@ -330,10 +326,10 @@ Partial Public Class PanelTicketClass
 
         ' Only the text before the first '-' and the text after it are examined, even when there
         ' are more hyphens.
-        Dim iPlateFirst As String = TextBoxCarPlate.Text.Split("-")(0)
-        Dim iPlateSencond As String = TextBoxCarPlate.Text.Split("-")(1)
+        Dim PlateFirstPart As String = TextBoxCarPlate.Text.Split("-")(0)
+        Dim PlateSecondPart As String = TextBoxCarPlate.Text.Split("-")(1)
 
-        If iPlateFirst.Length = 0 Or iPlateSencond.Length = 0 Then
+        If PlateFirstPart.Length = 0 Or PlateSecondPart.Length = 0 Then
             MsgBox("車牌格式不正確!")
             ButtonNewTicket.Enabled = True
             EnableScanner(True)
@@ -383,22 +379,22 @@ Partial Public Class PanelTicketClass
                 Next
             End If
 
-            Dim PatternChar As String = "^[A-Za-z]+$"
-            Dim FirstChar As Regex = New Regex(PatternChar, RegexOptions.IgnoreCase)
-            Dim crachar1 As MatchCollection = FirstChar.Matches(TextBoxCarPlate.Text.Substring(0, 1))
-            Dim crachar2 As MatchCollection = FirstChar.Matches(TextBoxCarPlate.Text.Substring(1, 1))
-            Dim crachar3 As MatchCollection = FirstChar.Matches(TextBoxCarPlate.Text.Substring(2, 1))
+            Dim LetterPattern As String = "^[A-Za-z]+$"
+            Dim LetterRegex As Regex = New Regex(LetterPattern, RegexOptions.IgnoreCase)
+            Dim FirstCharMatches As MatchCollection = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(0, 1))
+            Dim SecondCharMatches As MatchCollection = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(1, 1))
+            Dim ThirdCharMatches As MatchCollection = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(2, 1))
 
             ' For a 7-character plate, characters 0-2 and 4-6 form two groups. If the first
             ' character of a group is a letter, '1' and '0' are rejected anywhere in that group.
             ' Otherwise 'I' and 'O' are rejected. A '-' inside either group is rejected.
             If TextBoxCarPlate.Text.Length = 7 And TextBoxCarPlate.Text.Contains("軍") = False Then
-                Dim cracchar11 As MatchCollection = FirstChar.Matches(TextBoxCarPlate.Text.Substring(0, 1))
-                Dim crachar4 As MatchCollection = FirstChar.Matches(TextBoxCarPlate.Text.Substring(4, 1))
+                Dim LeadCharMatches As MatchCollection = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(0, 1))
+                Dim FifthCharMatches As MatchCollection = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(4, 1))
                 Dim i As Integer = 0
                 For i = 0 To 2
-                    Dim cracchar6 As MatchCollection = FirstChar.Matches(TextBoxCarPlate.Text.Substring(i, 1))
-                    If cracchar11.Count > 0 Then      '第0個字元為英文或數字                        
+                    Dim CharMatches As MatchCollection = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(i, 1))
+                    If LeadCharMatches.Count > 0 Then      '第0個字元為英文或數字                        
                         If TextBoxCarPlate.Text.Substring(i, 1) = "1" Or TextBoxCarPlate.Text.Substring(i, 1) = "0" Then
                             MsgBox("車牌格式不正確!")
                             ButtonNewTicket.Enabled = True
@@ -424,8 +420,8 @@ Partial Public Class PanelTicketClass
                 Next
 
                 For j As Integer = 4 To 6
-                    Dim cracchar6 As MatchCollection = FirstChar.Matches(TextBoxCarPlate.Text.Substring(j, 1))
-                    If crachar4.Count > 0 Then      '第0個字元為英文或數字                        
+                    Dim CharMatches As MatchCollection = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(j, 1))
+                    If FifthCharMatches.Count > 0 Then      '第0個字元為英文或數字                        
                         If TextBoxCarPlate.Text.Substring(j, 1) = "1" Or TextBoxCarPlate.Text.Substring(j, 1) = "0" Then
                             MsgBox("車牌格式不正確!")
                             ButtonNewTicket.Enabled = True
@@ -455,9 +451,9 @@ Partial Public Class PanelTicketClass
                 ' at positions 0-2 or 4-7.
                 For a As Integer = 0 To 2
 
-                    Dim cracchar5 As MatchCollection = FirstChar.Matches(TextBoxCarPlate.Text.Substring(a, 1))
+                    Dim CharMatches As MatchCollection = LetterRegex.Matches(TextBoxCarPlate.Text.Substring(a, 1))
 
-                    If cracchar5.Count < 0 Or IsNumeric(TextBoxCarPlate.Text.Substring(4, 4)) = False Then
+                    If CharMatches.Count < 0 Or IsNumeric(TextBoxCarPlate.Text.Substring(4, 4)) = False Then
                         MsgBox("車牌格式不正確!")
                         ButtonNewTicket.Enabled = True
                         EnableScanner(True)
@@ -505,43 +501,43 @@ Partial Public Class PanelTicketClass
 
         If ismonth = True Then '防呆罰單有開出月租車就跳開
 
-            If SEctionID1.Contains("278") Or SEctionID1.Contains("279") Then
+            If SectionID1.Contains("278") Or SectionID1.Contains("279") Then
                 MsgBox(TextBoxCarPlate.Text & ", 此車號為月租車，不需開單!!")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
                 '市場停車場
-            ElseIf SEctionID1.Contains("281") Then
+            ElseIf SectionID1.Contains("281") Then
                 MsgBox(TextBoxCarPlate.Text & ", 此車號為月租車，中央市場不需開單!!")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
-            ElseIf SEctionID1.Contains("632") Or SEctionID1.Contains("635") Then
+            ElseIf SectionID1.Contains("632") Or SectionID1.Contains("635") Then
                 MsgBox(TextBoxCarPlate.Text & ", 此車號為月租車，漁光島月租車不需開單!!")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
-            ElseIf SEctionID1.Contains("940") Or SEctionID1.Contains("941") Then
+            ElseIf SectionID1.Contains("940") Or SectionID1.Contains("941") Then
                 MsgBox(TextBoxCarPlate.Text & ", 此車號為月租車，多良車站不需開單!!")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
-            ElseIf SEctionID1.Contains("199") Or SEctionID1.Contains("1A0") Or SEctionID1.Contains("1A1") Or SEctionID1.Contains("1A2") Or SEctionID1.Contains("1A3") Then
+            ElseIf SectionID1.Contains("199") Or SectionID1.Contains("1A0") Or SectionID1.Contains("1A1") Or SectionID1.Contains("1A2") Or SectionID1.Contains("1A3") Then
                 MsgBox(TextBoxCarPlate.Text & "為月租車，在監理站不需開單!")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
-            ElseIf SEctionID1.Contains("471") Or SEctionID1.Contains("472") Then
+            ElseIf SectionID1.Contains("471") Or SectionID1.Contains("472") Then
                 MsgBox(TextBoxCarPlate.Text & "為月租車，新市場不需開單!")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
-            ElseIf SEctionID1.Contains("510") Then
+            ElseIf SectionID1.Contains("510") Then
                 MsgBox(TextBoxCarPlate.Text & "為月租車，小南門分期市場不需開單!")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
-            ElseIf SEctionID1.Contains("848") Then
+            ElseIf SectionID1.Contains("848") Then
                 MsgBox(TextBoxCarPlate.Text & "為月租車，郵局不需開單!")
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
@@ -562,11 +558,11 @@ Partial Public Class PanelTicketClass
 
         End If
 
-        Dim mytickets As GT_DataSet.GT_TicketRow
-        mytickets = GT.GetTicketByPlate(PDAID, SEctionID1, TextBoxParkSpace.Text, TextBoxCarPlate.Text)
+        Dim ExistingTicket As GT_DataSet.GT_TicketRow
+        ExistingTicket = GT.GetTicketByPlate(RegionID, SectionID1, TextBoxParkSpace.Text, TextBoxCarPlate.Text)
 
-        If mytickets IsNot Nothing Then
-            Dim nextslot As Integer = GT.FindNextTicketSlot(mytickets)
+        If ExistingTicket IsNot Nothing Then
+            Dim nextslot As Integer = GT.FindNextTicketSlot(ExistingTicket)
             ' A nextslot of 0 means every slot for today is already used.
             If nextslot = 0 Then
                 MsgBox("此車牌號碼已有開單紀錄，今日已無可續單之時段!")
@@ -578,8 +574,8 @@ Partial Public Class PanelTicketClass
             ' Renewal is refused only when the existing ticket is dated today and the value at the
             ' nextslot column is still later than the current minute of the day. A ticket from an
             ' earlier date never blocks here.
-            If mytickets.ParkingDate.Date = Now.Date And mytickets(nextslot) > Math.Floor(Now.TimeOfDay.TotalMinutes) Then
-                MsgBox("此車牌號碼已有開單紀錄，並尚未到可續單之時間!下一段開始時間" + GT_DataAccessClass.Time(mytickets.Item("S" + nextslot.ToString + "_StartTime")))
+            If ExistingTicket.ParkingDate.Date = Now.Date And ExistingTicket(nextslot) > Math.Floor(Now.TimeOfDay.TotalMinutes) Then
+                MsgBox("此車牌號碼已有開單紀錄，並尚未到可續單之時間!下一段開始時間" + GT_DataAccessClass.Time(ExistingTicket.Item("S" + nextslot.ToString + "_StartTime")))
                 ButtonNewTicket.Enabled = True
                 EnableScanner(True)
                 Exit Sub
@@ -596,7 +592,7 @@ Partial Public Class PanelTicketClass
         Dim myticket As GT_DataSet.GT_TicketRow
         ' Slots 1 to GT.MaxTicketSlot are requested, and the discount flags set above are read
         ' from Me.
-        myticket = GT.CreateNewTicket(Now, PDAID, SEctionID1, TextBoxParkSpace.Text, isDisability, ismonth, 1, GT.MaxTicketSlot, TextBoxCarPlate.Text, ComboBoxCarMake.SelectedValue, ComboBoxCarColor.SelectedValue, ComboBoxCarType.SelectedValue)
+        myticket = GT.CreateNewTicket(Now, RegionID, SectionID1, TextBoxParkSpace.Text, isDisability, ismonth, 1, GT.MaxTicketSlot, TextBoxCarPlate.Text, ComboBoxCarMake.SelectedValue, ComboBoxCarColor.SelectedValue, ComboBoxCarType.SelectedValue)
         GT.PrintTicket(myticket)
 
         ' The photo step runs only after the ticket has been printed.

@@ -2,12 +2,6 @@ Imports RALVAVEL.GT_DataAccessClass
 Partial Public Class PanelTicketClass
     Inherits System.Windows.Forms.UserControl
 
-#Region "Variables"
-#End Region
-
-#Region "Controls"
-#End Region
-
 #Region "Camera"
     Private Sub NewTicketPhotoShootingFlow(ByVal Ticket As GT_DataSet.GT_TicketRow)
         Dim strw As New OpenNETCF.Diagnostics.Stopwatch

@@ -75,7 +75,7 @@ Partial Public Class PanelTicketClass
     Private Sub ButtonDisability_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDisability.Click
         Dim BlockID As String
         Dim IsMonthlyPlate, IsDisabilityPlate As Boolean
-        Dim CheckTaxBureauResult, PLateStr, tmpStr, CheckCancelCarStr As String
+        Dim CheckTaxBureauResult, CancelType, ZipCode, CheckCancelCarStr As String
         ' The tax bureau result is only displayed and never stops issuing.
         CheckTaxBureauResult = GT.CheckTaxBureau(TextBoxCarPlate.Text.Trim)
         If Not String.IsNullOrEmpty(CheckTaxBureauResult) Then
@@ -83,8 +83,8 @@ Partial Public Class PanelTicketClass
         End If
 
         CheckCancelCarStr = ""
-        PLateStr = ""
-        tmpStr = ""
+        CancelType = ""
+        ZipCode = ""
         ' The shared flags are reset so that an earlier attempt cannot carry into this one. A
         ' DisabilityUsedSlot of -1 means not yet looked up.
         FreeCarYN = False
@@ -95,12 +95,12 @@ Partial Public Class PanelTicketClass
         ' The first field "T" marks a cancelled plate, and the second field is shown as the postal
         ' code. This check stops before the button is disabled, so nothing has to be re-enabled.
         Dim CheckArr() As String = CheckCancelCarStr.Split("$")
-        PLateStr = CheckArr(0)
-        If CheckArr.Length > 1 Then tmpStr = CheckArr(1)
-        If PLateStr = "T" Then
+        CancelType = CheckArr(0)
+        If CheckArr.Length > 1 Then ZipCode = CheckArr(1)
+        If CancelType = "T" Then
             MsgBox("此車號為註銷牌照車輛，不開單請回報主管！" & Environment.NewLine _
                    & "車號：" & TextBoxCarPlate.Text & Environment.NewLine _
-                   & "郵遞區號：" & tmpStr)
+                   & "郵遞區號：" & ZipCode)
             Exit Sub
         End If
         '查竊盜警政單位該車號是否為失竊車輛, true 表示失竊車輛
@@ -126,7 +126,7 @@ Partial Public Class PanelTicketClass
         ' Sections counted by Check_Luye_Section never take a disability ticket. This is checked
         ' before the monthly pass.
         If GT.Check_Luye_Section(SectIDStr) > 0 Then
-            MsgBox(String.Format("鹿野高台路段不可開立身障單！"))
+            MsgBox("鹿野高台路段不可開立身障單！")
             ButtonDisability.Enabled = True
             BarcodeScanner.EnableScanner(True)
             Return
@@ -149,7 +149,7 @@ Partial Public Class PanelTicketClass
 
         '如果是機車，當日相同車號不開單
         Dim TargetDate As String
-        Dim BarcodeDistID As String
+        Dim MotorDistID As String
         Dim CarNo As String
         Dim CheckMotorChargeResult As Boolean
 
@@ -157,10 +157,10 @@ Partial Public Class PanelTicketClass
         ' district and the plate.
         If MotorClick = True Then
             TargetDate = Now.Date.ToString("yyyyMMdd")
-            BarcodeDistID = ComboBoxParkSections.SelectedValue.ToString().Split("|")(0)
+            MotorDistID = ComboBoxParkSections.SelectedValue.ToString().Split("|")(0)
             CarNo = TextBoxCarPlate.Text
             CheckMotorChargeResult = False
-            CheckMotorChargeResult = GT.CheckMotorCharge(TargetDate, BarcodeDistID, CarNo)
+            CheckMotorChargeResult = GT.CheckMotorCharge(TargetDate, MotorDistID, CarNo)
             If CheckMotorChargeResult = True Then
                 MsgBox("同一機車收費區域，當日收費1次。")
                 ButtonDisability.Enabled = True
@@ -256,8 +256,7 @@ Partial Public Class PanelTicketClass
                     End If
                     ' This loop rejects a dash from index 2 up to the next-to-last character.
                     For j As Integer = 2 To TextBoxCarPlate.Text.Length - 2
-                        Dim RedudantStr As String = TextBoxCarPlate.Text.Substring(j, 1)
-                        If RedudantStr = "-" Then
+                        If TextBoxCarPlate.Text.Substring(j, 1) = "-" Then
                             MsgBox("車牌格式不正確!")
                             ButtonDisability.Enabled = True
                             BarcodeScanner.EnableScanner(True)

@@ -32,11 +32,11 @@ Partial Public Class PanelTicketClass
 
     '系统model
     ''' <summary>
-    ''' A class-level Dim is Private, the same as the fields marked Private below.
+    ''' The on-screen keypad, made on the first visit to the ticket tab.
     ''' </summary>
     Dim Touchkey As ControlTouchkey
     ''' <summary>
-    ''' This is Public, so code outside this control can read and set it, and it starts False.
+    ''' Set when the officer accepts a stamp photo; the stamp flow then stamps the next due slot too.
     ''' </summary>
     Public ConStamp As Boolean
 
@@ -45,7 +45,7 @@ Partial Public Class PanelTicketClass
 
 
     ''' <summary>
-    ''' This starts False until it is assigned.
+    ''' The answer of the last theft check of a new ticket's plate.
     ''' </summary>
     Private IsLost As Boolean
 
