@@ -1,7 +1,7 @@
 ''' <summary>
-''' The ticket panel: login (job 3), statistics (5), the error log of a handler's error (12), road
-''' selection (13), spaces and hardware keys (14), motorcycle mode (19), touch keypad (22), clock line
-''' (23), and scanning on the panel's tabs and in 設定 through the scanner stand-in (26).
+''' The ticket panel: login, statistics, the error log of a handler's error, road selection, spaces
+''' and hardware keys, motorcycle mode, touch keypad, clock line, and scanning on the panel's tabs
+''' and in 設定 through the scanner stand-in.
 ''' </summary>
 Public Class PanelTests
     Implements IDisposable

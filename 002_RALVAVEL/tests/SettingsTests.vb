@@ -1,4 +1,4 @@
-''' <summary>The settings dialog (job 4 without data update, ET and delete), FormGTNote (24) and DesignerUtil (25).</summary>
+''' <summary>The settings dialog (without data update, ET and delete), FormGTNote and DesignerUtil.</summary>
 Public Class SettingsTests
     Implements IDisposable
 

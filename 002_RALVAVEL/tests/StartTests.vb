@@ -1,4 +1,4 @@
-''' <summary>The program's start, its patches, version and exit (jobs 1, 2, 10, 11).</summary>
+''' <summary>The program's start, its patches, version and exit.</summary>
 Public Class StartTests
     Implements IDisposable
 

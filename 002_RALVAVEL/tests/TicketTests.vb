@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The ticket panel's ticket jobs (15 new ticket, 16 continuation, 17 disability ticket, 18
-''' reprint, 20 replace tab, 21 audit tab) and the rules behind them: time slots, rate rules,
+''' The ticket panel's ticket jobs (new ticket, continuation, disability ticket, reprint, replace
+''' tab, audit tab) and the rules behind them: time slots, rate rules,
 ''' the plate checks' refusals. The data: section S09 of region A1, spaces 0001-0010 of block B9,
 ''' charged all day in 10-minute slots of 10 each; employee 1001 logged in.
 ''' </summary>

@@ -65,7 +65,7 @@ namespace GT_SQLite.Tests
 
 		const string IndexCount = "SELECT count(1) FROM sqlite_master WHERE type = 'index' AND name = 'Idx_Theft';";
 
-		[Fact] // job 28
+		[Fact]
 		public void TheftDatabaseIsUnpackedIndexedAndAnswersPlates()
 		{
 			MakeTheftGz("ABC-1234", "XYZ-5678");
@@ -82,7 +82,7 @@ namespace GT_SQLite.Tests
 			Assert.False(Utils.CheckTheftPlate(null));
 		}
 
-		[Fact] // job 28: a corrupt archive leaves no database behind, so the next run unpacks again
+		[Fact] // a corrupt archive leaves no database behind, so the next run unpacks again
 		public void ACorruptArchiveLeavesNoDatabaseAndTheNextRunUnpacksAgain()
 		{
 			File.WriteAllText(Path.Combine(dir, "GT_Theft.gz"), "not a gzip file");
@@ -95,7 +95,7 @@ namespace GT_SQLite.Tests
 			Assert.True(Utils.CheckTheftPlate("ABC-1234"));
 		}
 
-		[Fact] // job 28: a duplicate plate makes the unique index fail; DBIndex only logs it
+		[Fact] // a duplicate plate makes the unique index fail; DBIndex only logs it
 		public void DuplicatePlateLeavesNoIndexAndLookupsStillWork()
 		{
 			MakeTheftGz("ABC-1234", "ABC-1234");
@@ -108,7 +108,7 @@ namespace GT_SQLite.Tests
 			Assert.False(Utils.CheckTheftPlate("CLEAN-01"));
 		}
 
-		[Fact] // job 28: an existing database (already unpacked and indexed) is never overwritten
+		[Fact] // an existing database (already unpacked and indexed) is never overwritten
 		public void DecompressLeavesAnExistingDatabaseAlone()
 		{
 			MakeTheftGz("ABC-1234");
@@ -120,7 +120,7 @@ namespace GT_SQLite.Tests
 			Assert.Equal("already here", File.ReadAllText(Db));
 		}
 
-		[Fact] // job 29
+		[Fact]
 		public void GZipAndDeflateRoundTripAFile()
 		{
 			var data = new byte[100000];

@@ -6,7 +6,7 @@ using System.Threading;
 using System.Windows.Forms;
 using Xunit;
 
-/// <summary>The scanner wrapper on the scanner stand-in: reads and errors (job 26), the settings calls (job 27).</summary>
+/// <summary>The scanner wrapper on the scanner stand-in: reads and errors, the settings calls.</summary>
 public class ScannerTests
 {
     /// <summary>Runs Body with a Scanner of a form on an STA thread; Body waits with a message pump.</summary>
